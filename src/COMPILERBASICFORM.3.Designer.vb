@@ -1,0 +1,4 @@
+Partial Class COMPILERBASICFORM
+    Inherits System.Windows.Forms.Form
+
+End Class

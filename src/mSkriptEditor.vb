@@ -1,0 +1,88 @@
+Module mSkriptEditor
+
+    Public TheFileBokReader As String
+    Public TheFileBokReaderCheck As Boolean
+    Public TheSkriptText As String
+
+    ''' <summary>
+    ''' If Shell fails, the error is skipped, TheId_ap stays 0, and the message is shown.
+    ''' </summary>
+    Public Sub MKRun(ByVal MKRunApp As String)
+        On Error Resume Next
+        Dim TheId_ap As Integer
+        TheId_ap = Shell(MKRunApp, AppWinStyle.NormalFocus)
+        If TheId_ap = Nothing Then
+            MsgBox("App kann NICHT, gestarted werden !!!", 64, "Programm-Meldung")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The reader opens modally and is disposed once it closes.
+    ''' </summary>
+    Public Sub MyOnSimpleReader()
+        Dim ThkeForm As BOKREADERFORM
+        ThkeForm = New BOKREADERFORM
+        Beep()
+        ThkeForm.ShowDialog()
+        ThkeForm.Dispose()
+        ThkeForm = Nothing
+    End Sub
+
+    Public Sub MyOnFILELIST(ByVal FileName As String)
+        If FileName = "" Then Exit Sub
+        ' The path is built by plain concatenation, so APIPath must end with a path separator.
+        TheFileBokReader = APIPath + "BOK\" + FileName
+        ' TheFileBokReaderCheck chooses between Notepad and the built-in reader.
+        If TheFileBokReaderCheck Then
+            MKRun("notepad.exe " + APIPath + "BOK\" + FileName)
+        Else
+            MyOnSimpleReader()
+        End If
+        Beep()
+    End Sub
+
+    Public Sub MyLoadSkript(ByVal TheDialog As FileDialog, ByRef TheText As String)
+        TheDialog.FileName = ""
+        TheDialog.ShowDialog()
+        ' On cancel, TheText is left unchanged.
+        If TheDialog.FileName = "" Then Exit Sub
+
+        TheText = MYCOMPILE.SpecialFileLoader(TheDialog.FileName)
+        TheSkriptText = "Status: Quellcode geladen"
+        Beep()
+    End Sub
+
+    Public Sub MySaveSkript(ByVal TheDialog As FileDialog, ByVal TheText As String)
+        TheDialog.FileName = ""
+        ' Empty text is refused before the dialog opens.
+        If TheText = "" Then
+            MsgBox("Quellcode wurde NICHT angegeben !!! ", 64, "Programm-Meldung")
+            Exit Sub
+        End If
+        TheDialog.ShowDialog()
+        If TheDialog.FileName = "" Then Exit Sub
+
+        MYCOMPILE.SpecialFileSaver(TheDialog.FileName, TheText)
+        TheSkriptText = "Status: Quellcode gesichert"
+        Beep()
+    End Sub
+
+    ''' <summary>
+    ''' A template is only shown in Notepad or the reader; it is not loaded into TheText.
+    ''' </summary>
+    Public Sub MyVorlageSkript(ByVal TheDialog As FileDialog)
+        TheDialog.FileName = ""
+
+        TheDialog.ShowDialog()
+        If TheDialog.FileName = "" Then Exit Sub
+        TheFileBokReader = TheDialog.FileName
+        If TheFileBokReaderCheck Then
+            MKRun("notepad.exe " + TheDialog.FileName)
+        Else
+            MyOnSimpleReader()
+        End If
+        TheSkriptText = "Status: Vorlage geladen"
+        Beep()
+    End Sub
+
+End Module
