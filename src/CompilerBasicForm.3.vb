@@ -62,6 +62,7 @@ Partial Public Class COMPILERBASICFORM
         Call mIconEditor.DeInitIcon()
         Call mMapEditor.DeInitMap()
         Call mSpriteEditor.DeInitSprite()
+        Call mAmalEditor.DeInitAmal()
         Call MYGDI.DeAktiviere()
     End Sub
     Private Sub FONTCOLORPIC_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles FONTCOLORPIC.Paint

@@ -1,4 +1,0 @@
-Partial Class COMPILERBASICFORM
-    Inherits System.Windows.Forms.Form
-
-End Class

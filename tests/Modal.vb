@@ -1,0 +1,44 @@
+Imports System.Reflection
+
+''' <summary>
+''' Answers the modal windows that a test's call opens on this thread: a file dialog gets the given
+''' name and its button pressed, a message box is closed and its text kept in Messages.
+''' </summary>
+Module Modal
+
+    Public Messages As New List(Of String)
+
+    Public Function Answer(ByVal ParamArray FileNames() As String) As Timer
+        Dim Names As New Queue(Of String)(FileNames)
+        Dim T As New Timer With {.Interval = 100}
+        Messages.Clear()
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If Not F.Modal Then Continue For
+                                   Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                   If Text IsNot Nothing Then
+                                       Messages.Add(CStr(Text.GetValue(F)))
+                                       F.Close()
+                                   ElseIf TypeOf F.AcceptButton Is Button AndAlso Names.Count > 0 Then
+                                       NameBox(F).Text = Names.Dequeue()
+                                       CType(F.AcceptButton, Button).PerformClick()
+                                   Else
+                                       F.Close()
+                                   End If
+                                   Exit For
+                               Next
+                           End Sub
+        T.Start()
+        Return T
+    End Function
+
+    Private Function NameBox(ByVal Parent As Control) As ComboBox
+        For Each C As Control In Parent.Controls
+            If TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then Return CType(C, ComboBox)
+            Dim Inner As ComboBox = NameBox(C)
+            If Inner IsNot Nothing Then Return Inner
+        Next
+        Return Nothing
+    End Function
+
+End Module
