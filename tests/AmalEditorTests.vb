@@ -11,10 +11,6 @@ Public Class AmalEditorTests
         FillAmal(0)
     End Sub
 
-    Private Shared Function Mouse(ByVal Button As MouseButtons, ByVal X As Integer, ByVal Y As Integer) As MouseEventArgs
-        Return New MouseEventArgs(Button, 1, X, Y, 0)
-    End Function
-
     <Fact>
     Public Sub PlacesAmalsOverTheImportedMapWithTheViewScrolled()
         Dim Icons As String = SheetFile(4), Sprites As String = SheetFile(6), Karte As String = NewFile(".map")

@@ -13,10 +13,6 @@ Public Class FontEditorTests
         DummySperr = False
     End Sub
 
-    Private Shared Function Mouse(ByVal Button As MouseButtons, ByVal X As Integer, ByVal Y As Integer) As MouseEventArgs
-        Return New MouseEventArgs(Button, 1, X, Y, 0)
-    End Function
-
     <Fact>
     Public Sub PicksAColourThenPaintsLeftAndErasesRightInTheChosenCharacter()
         MyOnMausFONTCOLORPIC(Mouse(MouseButtons.Left, 57, 5), P, PO)

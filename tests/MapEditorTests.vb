@@ -14,10 +14,6 @@ Public Class MapEditorTests
         FillMap(0)
     End Sub
 
-    Private Shared Function Mouse(ByVal Button As MouseButtons, ByVal X As Integer, ByVal Y As Integer) As MouseEventArgs
-        Return New MouseEventArgs(Button, 1, X, Y, 0)
-    End Function
-
     <Fact>
     Public Sub ImportsAnIconSetAndPlacesAndClearsPartsWithTheViewScrolled()
         Dim Datei As String = SheetFile(4)

@@ -1,10 +1,14 @@
 Imports System.IO
 
 ''' <summary>
-''' Files that the tests make: a sheet of 32×32 tiles, each filled with its own colour, saved as a
-''' BMP, and the name of a new temporary file.
+''' What the tests hand the editors: a mouse event, a sheet of 32×32 tiles, each filled with its
+''' own colour, saved as a BMP, and the name of a new temporary file.
 ''' </summary>
 Module Sheets
+
+    Public Function Mouse(ByVal Button As MouseButtons, ByVal X As Integer, ByVal Y As Integer) As MouseEventArgs
+        Return New MouseEventArgs(Button, 1, X, Y, 0)
+    End Function
 
     Public Function TileColour(ByVal Nummer As Integer) As Color
         Return Color.FromArgb(255, 4 * Nummer, 100, 200)

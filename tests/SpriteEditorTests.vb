@@ -13,10 +13,6 @@ Public Class SpriteEditorTests
         DummySperr = False
     End Sub
 
-    Private Shared Function Mouse(ByVal Button As MouseButtons, ByVal X As Integer, ByVal Y As Integer) As MouseEventArgs
-        Return New MouseEventArgs(Button, 1, X, Y, 0)
-    End Function
-
     <Fact>
     Public Sub PicksAColourThenPaintsLeftAndErasesRightInTheChosenSprite()
         MyOnMausSPRITECOLORPIC(Mouse(MouseButtons.Left, 157, 5), P, PO)
