@@ -144,8 +144,7 @@ Public Class cNetCompiler
         ' Output mode overwrites an existing file.
         FileOpen(1, DateiName, OpenMode.Output)
 
-        ' PrintLine adds a line end, so each save then load appends one newline to the text.
-        PrintLine(1, SourceCode)
+        Print(1, SourceCode)
 
         FileClose(1)
     End Sub

@@ -2,7 +2,8 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Answers the modal windows that a test's call opens on this thread: a file dialog gets the given
-''' name and its button pressed, a message box is closed and its text kept in Messages.
+''' name and its button pressed; a message box or another window is closed, and its text (the
+''' first text box's) kept in Messages.
 ''' </summary>
 Module Modal
 
@@ -20,9 +21,10 @@ Module Modal
                                        Messages.Add(CStr(Text.GetValue(F)))
                                        F.Close()
                                    ElseIf TypeOf F.AcceptButton Is Button AndAlso Names.Count > 0 Then
-                                       NameBox(F).Text = Names.Dequeue()
+                                       Find(Of ComboBox)(F, Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = Names.Dequeue()
                                        CType(F.AcceptButton, Button).PerformClick()
                                    Else
+                                       Messages.Add(Find(Of TextBox)(F, Function(C) True)?.Text)
                                        F.Close()
                                    End If
                                    Exit For
@@ -32,10 +34,10 @@ Module Modal
         Return T
     End Function
 
-    Private Function NameBox(ByVal Parent As Control) As ComboBox
+    Private Function Find(Of T As Control)(ByVal Parent As Control, ByVal Fits As Func(Of T, Boolean)) As T
         For Each C As Control In Parent.Controls
-            If TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then Return CType(C, ComboBox)
-            Dim Inner As ComboBox = NameBox(C)
+            If TypeOf C Is T AndAlso Fits(CType(C, T)) Then Return CType(C, T)
+            Dim Inner As T = Find(C, Fits)
             If Inner IsNot Nothing Then Return Inner
         Next
         Return Nothing
