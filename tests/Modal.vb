@@ -14,7 +14,7 @@ Module Modal
         Dim T As New Timer With {.Interval = 100}
         Messages.Clear()
         AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms
+                               For Each F As Form In Application.OpenForms.Cast(Of Form)().Reverse()
                                    If Not F.Modal Then Continue For
                                    Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                    If Text IsNot Nothing Then
