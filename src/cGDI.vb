@@ -52,7 +52,9 @@ Public Class cGDI
     Public Sub LeseBitMap(ByVal Nummer As Byte, ByVal DateiName As String, ByVal Maske As Boolean)
         ' Copying into a new Bitmap gives a 32-bit ARGB image whatever the file format, so
         ' SetPixel and Graphics.FromImage also work on files stored with a palette.
-        BitmapBuffer(Nummer) = New Bitmap(Image.FromFile(DateiName))
+        Dim DummyBild As Image = Image.FromFile(DateiName)
+        BitmapBuffer(Nummer) = New Bitmap(DummyBild)
+        DummyBild.Dispose()
         If Maske = True Then BitmapBuffer(Nummer).MakeTransparent(Color.Black)
     End Sub
     Public Sub SichereBitMap(ByVal Nummer As Byte, ByVal DateiName As String)

@@ -44,8 +44,9 @@ Public Class cNetCompiler
             .MainClass = MainClassName
             .IncludeDebugInformation = chkIncludeDebugInfo
 
-            ' UserDLL is appended as-is as one extra reference.
-            .CompilerOptions = "/optimize /reference:" & UserDLL
+            ' UserDLL, if given, is one extra reference, quoted so that a path may hold spaces.
+            .CompilerOptions = "/optimize"
+            If UserDLL <> "" Then .CompilerOptions &= " /reference:""" & UserDLL & """"
 
             For Each asm As System.Reflection.Assembly _
                 In AppDomain.CurrentDomain.GetAssemblies()
@@ -69,8 +70,8 @@ Public Class cNetCompiler
 
         Dim results As CompilerResults = codeCompiler.CompileAssemblyFromSource(cpParameters, SourceCode)
 
-        ' Warnings are part of Errors too, so a build with only warnings also shows this message.
-        If results.Errors.Count > 0 Then
+        ' Warnings are part of Errors too; only a real error makes the build fail.
+        If results.Errors.HasErrors Then
             Dim sErrorText As String = "Kompilierung ist fehlgeschlagen" & vbNewLine
             For Each compError As CompilerError In results.Errors
                 sErrorText += vbNewLine & compError.ToString
@@ -96,7 +97,7 @@ Public Class cNetCompiler
 
         Dim results As CompilerResults = codeCompiler.CompileAssemblyFromFile(cpParameters, SourceDatei)
 
-        If results.Errors.Count > 0 Then
+        If results.Errors.HasErrors Then
             Dim sErrorText As String = "Kompilierung ist fehlgeschlagen" & vbNewLine
             For Each compError As CompilerError In results.Errors
                 sErrorText += vbNewLine & compError.ToString
@@ -139,9 +140,8 @@ Public Class cNetCompiler
     End Function
 
     Public Sub SpecialFileSaver(ByVal DateiName As String, ByVal SourceCode As String)
-        On Error Resume Next
-
-        ' Output mode overwrites an existing file.
+        ' Output mode overwrites an existing file. A file that cannot be written throws, so the
+        ' caller can tell the user.
         FileOpen(1, DateiName, OpenMode.Output)
 
         Print(1, SourceCode)

@@ -149,7 +149,9 @@ Module mAmalEditor
         ' Errors are skipped, so an unreadable image gives no message.
         On Error Resume Next
 
-        BitMapAmalKomplettIcons = New Bitmap(Image.FromFile(DateiName))
+        Dim DummyBild As Image = Image.FromFile(DateiName)
+        BitMapAmalKomplettIcons = New Bitmap(DummyBild)
+        DummyBild.Dispose()
 
         CopyPixel(BitMapAmalKomplettIcons, 0, 0, BitMapAmalKomplettIcon, 0, 0, 320, 128, False)
 
@@ -175,7 +177,9 @@ Module mAmalEditor
     Public Sub LoadAmalSpritess(ByVal DateiName As String)
         Dim BitMapAmalKomplettSprites As Bitmap
         On Error Resume Next
-        BitMapAmalKomplettSprites = New Bitmap(Image.FromFile(DateiName))
+        Dim DummyBild As Image = Image.FromFile(DateiName)
+        BitMapAmalKomplettSprites = New Bitmap(DummyBild)
+        DummyBild.Dispose()
 
         CopyPixel(BitMapAmalKomplettSprites, 0, 0, BitMapAmalKomplettSprite, 0, 0, 320, 192, False)
         ' Refreshes the preview so it shows the chosen sprite from the newly loaded sheet.
@@ -256,17 +260,18 @@ Module mAmalEditor
             Exit Sub
         End If
 
-        SaveAmal(TheDialog.FileName)
-
-        Beep()
+        Try
+            SaveAmal(TheDialog.FileName)
+            Beep()
+        Catch ex As Exception
+            MsgBox("Datei wurde NICHT gesichert !!!", MsgBoxStyle.Information, "Programm-Meldung")
+        End Try
 
     End Sub
 
     Public Sub SaveAmal(ByVal DateiName As String)
 
         Dim I As Integer
-
-        On Error Resume Next
 
         FileOpen(1, DateiName, OpenMode.Binary, OpenAccess.Write, OpenShare.Default)
 
@@ -315,6 +320,7 @@ Module mAmalEditor
         Dim I As Integer
         Dim Jk As Integer
         Dim MyRect3 As Rectangle
+        Dim GridPen As New Pen(Color.DarkGray)
 
         Dim MX, MY As Integer
         G.Clear(Color.Black)
@@ -346,16 +352,18 @@ Module mAmalEditor
 
         ' Eleven vertical and seven horizontal lines frame the ten by six visible cells.
         For I = 1 To 11
-            G.DrawLine(New Pen(Color.DarkGray), MX, MY, MX, MY + 192)
+            G.DrawLine(GridPen, MX, MY, MX, MY + 192)
             MX = MX + 32
         Next
         MX = 0
         MY = 0
 
         For I = 1 To 7
-            G.DrawLine(New Pen(Color.DarkGray), MX, MY, MX + 320, MY)
+            G.DrawLine(GridPen, MX, MY, MX + 320, MY)
             MY = MY + 32
         Next
+        GridPen.Dispose()
+        GridPen = Nothing
 
 
     End Sub

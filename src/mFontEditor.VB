@@ -136,6 +136,8 @@ Module mFontEditor
         G.Clear(Color.Black)
 
         Dim FarbWerte As Color
+        Dim SolidN As SolidBrush
+        Dim PenN As New Pen(Color.DarkGray)
         Dim L As Integer
         Dim L1 As Integer
         Dim L2 As Integer
@@ -154,7 +156,9 @@ Module mFontEditor
             X = 0
             For L1 = 1 To 16
                 FarbWerte = BitMapFontShow.GetPixel(X, Y)
-                G.FillRectangle(New SolidBrush(FarbWerte), Z1, Z2, 10, 10)
+                SolidN = New SolidBrush(FarbWerte)
+                G.FillRectangle(SolidN, Z1, Z2, 10, 10)
+                SolidN.Dispose()
                 Z1 = Z1 + 10
                 X = X + 1
                 L = L + 1
@@ -166,16 +170,17 @@ Module mFontEditor
         Z1 = 0
         Z2 = 0
         For I = 1 To 17
-            G.DrawLine(New Pen(Color.DarkGray), Z1, Z2, Z1, Z2 + 10 * 16)
+            G.DrawLine(PenN, Z1, Z2, Z1, Z2 + 10 * 16)
             Z1 = Z1 + 10
         Next I
 
         Z1 = 0
         Z2 = 0
         For J = 1 To 17
-            G.DrawLine(New Pen(Color.DarkGray), Z1, Z2, Z1 + 10 * 16, Z2)
+            G.DrawLine(PenN, Z1, Z2, Z1 + 10 * 16, Z2)
             Z2 = Z2 + 10
         Next J
+        PenN.Dispose()
 
         P.Refresh()
     End Sub
@@ -284,8 +289,12 @@ Module mFontEditor
         TheDialog.FileName = ""
         TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
-        SaveFonts(TheDialog.FileName)
-        Beep()
+        Try
+            SaveFonts(TheDialog.FileName)
+            Beep()
+        Catch ex As Exception
+            MsgBox("Datei wurde NICHT gesichert !!!", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, "Programm-Meldung")
+        End Try
     End Sub
 
     Public Sub CopyFont(ByVal P As PictureBox, ByVal PP As PictureBox)
@@ -353,8 +362,6 @@ Module mFontEditor
     End Sub
     Public Sub SaveFonts(ByVal DateiName As String)
 
-        On Error Resume Next
-
         Dim DummyCopy As New Bitmap(320, 32)
         Dim DummyCopyG As Graphics = Graphics.FromImage(DummyCopy)
 
@@ -363,6 +370,7 @@ Module mFontEditor
         CopyPixel(BitMapFontKomplett, 0, 0, DummyCopy, 0, 0, 320, 32, False)
         DummyCopy.Save(DateiName, ImageFormat.Bmp)
         '   den Ram-Pic wieder freigeben
+        DummyCopyG.Dispose()
         DummyCopy.Dispose()
         DummyCopy = Nothing
 

@@ -155,6 +155,8 @@ Module mIconEditor
         Dim IconCount As Integer
         Dim PixelCount As Integer
         Dim PosY As Integer
+        Dim aBRUSH As SolidBrush
+        Dim Pen1 As New Pen(Color.DarkGray)
         G.Clear(Color.Black)
         ' Pixel-Zähler
         PixelCount = 0
@@ -171,7 +173,9 @@ Module mIconEditor
             b = 0
             For IconCount = 1 To 32
                 aNewColor = BitMapIconShow.GetPixel(b, CountY)
-                G.FillRectangle(New SolidBrush(aNewColor), CountX, PosY, 10, 10)
+                aBRUSH = New SolidBrush(aNewColor)
+                G.FillRectangle(aBRUSH, CountX, PosY, 10, 10)
+                aBRUSH.Dispose() : aBRUSH = Nothing
                 CountX = CountX + 10
                 b = b + 1
                 PixelCount = PixelCount + 1
@@ -181,14 +185,15 @@ Module mIconEditor
         Next c
         CountX = 0 : b = 0
         For IconCount = 1 To 33
-            G.DrawLine(New Pen(Color.DarkGray), CountX, b, CountX, b + 360)
+            G.DrawLine(Pen1, CountX, b, CountX, b + 360)
             CountX = CountX + 10
         Next IconCount
         CountX = 0 : b = 0
         For IconCount = 1 To 33
-            G.DrawLine(New Pen(Color.DarkGray), CountX, b, CountX + 360, b)
+            G.DrawLine(Pen1, CountX, b, CountX + 360, b)
             b = b + 10
         Next IconCount
+        Pen1.Dispose() : Pen1 = Nothing
         P.Refresh()
     End Sub
 
@@ -266,8 +271,12 @@ Module mIconEditor
     Sub SaveIcon(ByVal TheDialog As Windows.Forms.FileDialog)
         TheDialog.FileName = "" : TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
-        SaveIcons(TheDialog.FileName)
-        Beep()
+        Try
+            SaveIcons(TheDialog.FileName)
+            Beep()
+        Catch ex As Exception
+            MsgBox("Datei wurde NICHT gesichert !!!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Programm-Meldung")
+        End Try
     End Sub
 
     ''' <summary>
@@ -276,7 +285,9 @@ Module mIconEditor
     ''' </summary>
     Sub LoadIcons(ByVal DateiName As String, ByVal P As Windows.Forms.PictureBox, ByVal PP As Windows.Forms.PictureBox)
         On Error Resume Next
-        Dim ABMweg As New Bitmap(Image.FromFile(DateiName))
+        Dim ABMbild As Image = Image.FromFile(DateiName)
+        Dim ABMweg As New Bitmap(ABMbild)
+        ABMbild.Dispose()
         CopyPixel(ABMweg, 0, 0, BitMapIconKomplett, 0, 0, 320, 128, False)
         ' Reloads the selected tile from the new sheet so the edit view matches it.
         CopyPixel(BitMapIconKomplett, IconPotX(IconNummerWahl), IconPotY(IconNummerWahl), BitMapIconShow, 0, 0, 32, 32, False)
@@ -285,7 +296,6 @@ Module mIconEditor
     End Sub
 
     Sub SaveIcons(ByVal DateiName As String)
-        On Error Resume Next
         Dim newImage As Bitmap
         Dim g As Graphics
         newImage = New Bitmap(320, 128)
@@ -296,6 +306,7 @@ Module mIconEditor
         With newImage
             .Save(DateiName, System.Drawing.Imaging.ImageFormat.Bmp)
         End With
+        g.Dispose() : g = Nothing
         newImage.Dispose() : newImage = Nothing
     End Sub
 

@@ -107,6 +107,7 @@ Module mMapEditor
         Dim Z As Integer
         Dim X, Y As Integer
         Dim Botten As Rectangle
+        Dim GridPen As New Pen(Color.DarkGray)
 
         Botten.X = OX
         Botten.Y = OY
@@ -129,14 +130,15 @@ Module mMapEditor
         ' 11 vertical lines (x = 0 to 320) and 7 horizontal lines (y = 0 to 192) outline the 10×6
         ' visible cells.
         For X = 1 To 11
-            G.DrawLine(New Pen(Color.DarkGray), NN, Y, NN, Y + 192)
+            G.DrawLine(GridPen, NN, Y, NN, Y + 192)
             NN = NN + 32
         Next X
         NN = 0 : Y = 0
         For X = 1 To 7
-            G.DrawLine(New Pen(Color.DarkGray), NN, Y, NN + 320, Y)
+            G.DrawLine(GridPen, NN, Y, NN + 320, Y)
             Y = Y + 32
         Next X
+        GridPen.Dispose() : GridPen = Nothing
     End Sub
 
     Sub LoadMapIcon(ByVal TheDialog As Windows.Forms.FileDialog, ByVal P As Windows.Forms.PictureBox, _
@@ -149,7 +151,9 @@ Module mMapEditor
 
     Sub LoadMapIcons(ByVal DateiName As String, ByVal P As Windows.Forms.PictureBox, ByVal PP As Windows.Forms.PictureBox)
         On Error Resume Next
-        Dim ABMweg As New Bitmap(Image.FromFile(DateiName))
+        Dim ABMbild As Image = Image.FromFile(DateiName)
+        Dim ABMweg As New Bitmap(ABMbild)
+        ABMbild.Dispose()
         CopyPixel(ABMweg, 0, 0, BitMapMapKomplettIcon, 0, 0, 320, 128, False)
         CopyPixel(BitMapMapKomplettIcon, MapIPotX(MapNummerWahl), MapIPotY(MapNummerWahl), BitMapMapShow, 0, 0, 32, 32, False)
         ABMweg.Dispose() : ABMweg = Nothing
@@ -233,8 +237,12 @@ Module mMapEditor
     Sub SaveMaps(ByVal TheDialog As Windows.Forms.FileDialog)
         TheDialog.FileName = "" : TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
-        SaveMap(TheDialog.FileName)
-        Beep()
+        Try
+            SaveMap(TheDialog.FileName)
+            Beep()
+        Catch ex As Exception
+            MsgBox("Datei wurde NICHT gesichert !!!", MsgBoxStyle.Information, "Programm-Meldung")
+        End Try
     End Sub
 
     Sub FillMap(ByVal TheFill As Byte)
@@ -268,7 +276,6 @@ Module mMapEditor
     End Sub
 
     Sub SaveMap(ByVal DateiName As String)
-        On Error Resume Next
         FileOpen(1, DateiName, OpenMode.Binary, OpenAccess.Write)
         Dim Z As Integer
         For Z = 0 To 240

@@ -62,9 +62,13 @@ Module mSkriptEditor
         TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
 
-        MYCOMPILE.SpecialFileSaver(TheDialog.FileName, TheText)
-        TheSkriptText = "Status: Quellcode gesichert"
-        Beep()
+        Try
+            MYCOMPILE.SpecialFileSaver(TheDialog.FileName, TheText)
+            TheSkriptText = "Status: Quellcode gesichert"
+            Beep()
+        Catch ex As Exception
+            MsgBox("Quellcode wurde NICHT gesichert !!!", 64, "Programm-Meldung")
+        End Try
     End Sub
 
     ''' <summary>

@@ -155,6 +155,8 @@ Module mSpriteEditor
     Public Sub MyOnPaintEDITSPRITEPIC(ByVal G As Graphics, ByVal P As PictureBox)
         Dim Feld, X, Y, XCont, YCont As Integer
         Dim TheColor As Color
+        Dim TheBrush As SolidBrush
+        Dim ThePen As New Pen(Color.DarkGray)
 
         G.Clear(Color.Black)
         Feld = 0
@@ -164,7 +166,9 @@ Module mSpriteEditor
             X = 0
             For XCont = 1 To 32
                 TheColor = BitMapSpriteShow.GetPixel(XCont - 1, YCont - 1)
-                G.FillRectangle(New SolidBrush(TheColor), X, Y, 10, 10)
+                TheBrush = New SolidBrush(TheColor)
+                G.FillRectangle(TheBrush, X, Y, 10, 10)
+                TheBrush.Dispose()
                 X = X + 10
                 Feld = Feld + 1
             Next
@@ -173,15 +177,16 @@ Module mSpriteEditor
         X = 0
         Y = 0
         For XCont = 1 To 33
-            G.DrawLine(New Pen(Color.DarkGray), X, Y, X, Y + 360)
+            G.DrawLine(ThePen, X, Y, X, Y + 360)
             X = X + 10
         Next
         X = 0
         Y = 0
         For YCont = 1 To 33
-            G.DrawLine(New Pen(Color.DarkGray), X, Y, X + 360, Y)
+            G.DrawLine(ThePen, X, Y, X + 360, Y)
             Y = Y + 10
         Next
+        ThePen.Dispose()
         P.Refresh()
     End Sub
 
@@ -363,8 +368,12 @@ Module mSpriteEditor
         TheDialog.FileName = ""
         TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
-        SaveSpritess(TheDialog.FileName)
-        Beep()
+        Try
+            SaveSpritess(TheDialog.FileName)
+            Beep()
+        Catch ex As Exception
+            MsgBox("Datei wurde NICHT gesichert !!!", 64, "Programm-Meldung")
+        End Try
     End Sub
 
     ''' <summary>
@@ -376,7 +385,9 @@ Module mSpriteEditor
         On Error Resume Next
 
         Dim DummyDateiLoad As Bitmap
-        DummyDateiLoad = New Bitmap(Image.FromFile(DateiName))
+        Dim DummyBild As Image = Image.FromFile(DateiName)
+        DummyDateiLoad = New Bitmap(DummyBild)
+        DummyBild.Dispose()
         CopyPixel(DummyDateiLoad, 0, 0, BitMapSpriteKomplett, 0, 0, 320, 192, False)
         CopyPixel(BitMapSpriteKomplett, SpritePotX(SpriteNummerWahl), SpritePotY(SpriteNummerWahl), BitMapSpriteShow, 0, 0, 32, 32, False)
         DummyDateiLoad.Dispose()
@@ -386,8 +397,6 @@ Module mSpriteEditor
     End Sub
 
     Public Sub SaveSpritess(ByVal DateiName As String)
-
-        On Error Resume Next
 
         Dim DummyDateiLoad As Bitmap
         Dim MyG As Graphics
@@ -399,6 +408,7 @@ Module mSpriteEditor
             ' The file is always written as BMP, whatever extension was chosen.
             .Save(DateiName, System.Drawing.Imaging.ImageFormat.Bmp)
         End With
+        MyG.Dispose()
         DummyDateiLoad.Dispose()
         DummyDateiLoad = Nothing
     End Sub

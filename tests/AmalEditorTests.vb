@@ -53,6 +53,10 @@ Public Class AmalEditorTests
             SaveAmals(Dialog)
         End Using
         Assert.Equal(241, New FileInfo(Datei).Length)
+        Using Dialog As New SaveFileDialog, Closer As Timer = Modal.Answer(Path.Combine(NewFile(""), "Satz.ama"))
+            SaveAmals(Dialog)
+        End Using
+        Assert.Equal({"Datei wurde NICHT gesichert !!!"}, Modal.Messages)
         FillAmal(0)
         Using Dialog As New OpenFileDialog, Closer As Timer = Modal.Answer(Datei)
             LoadAmals(Dialog)

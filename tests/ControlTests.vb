@@ -75,6 +75,20 @@ Public Class ControlTests
     End Sub
 
     <Fact>
+    Public Sub AUserDllInAFolderWithSpacesIsReferenced()
+        Dim Ordner As String = NewFile(" mit Leerzeichen"), Exe As String = NewFile(".exe")
+        Directory.CreateDirectory(Ordner)
+        File.Copy(Path.Combine(Application.StartupPath, "UserDefault.DLL"), Path.Combine(Ordner, "UserDefault.DLL"))
+        MYCOMPILE.NetCompilerWählen(False)
+        MYCOMPILE.NetCompilerEinstellen(Exe, "MyMain", Path.Combine(Ordner, "UserDefault.DLL"), False)
+        Using Closer As Timer = Modal.Answer()
+            MYCOMPILE.NetCompilerCompilen("Module MyMain" & vbLf & "    Sub Main()" & vbLf & "    End Sub" & vbLf & "End Module")
+        End Using
+        Assert.Empty(Modal.Messages)
+        Assert.True(File.Exists(Exe))
+    End Sub
+
+    <Fact>
     Public Sub RunningAMissingProgramGivesAMessage()
         Using Closer As Timer = Modal.Answer()
             MYCOMPILE.NetCompilerRun(NewFile(".exe"))

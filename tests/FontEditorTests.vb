@@ -88,6 +88,10 @@ Public Class FontEditorTests
         Using Saved As New Bitmap(Datei)
             Assert.Equal(New Size(320, 32), Saved.Size)
         End Using
+        Using Dialog As New SaveFileDialog, Closer As Timer = Modal.Answer(Path.Combine(NewFile(""), "Satz.bmp"))
+            SaveFont(Dialog)
+        End Using
+        Assert.Equal({"Datei wurde NICHT gesichert !!!"}, Modal.Messages)
         ClearFont(P, PO)
         Using Dialog As New OpenFileDialog, Closer As Timer = Modal.Answer(Datei)
             LoadFont(Dialog, P, PO)

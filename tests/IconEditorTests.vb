@@ -77,6 +77,10 @@ Public Class IconEditorTests
         Using Saved As New Bitmap(Datei)
             Assert.Equal(New Size(320, 128), Saved.Size)
         End Using
+        Using Dialog As New SaveFileDialog, Closer As Timer = Modal.Answer(Path.Combine(NewFile(""), "Satz.bmp"))
+            SaveIcon(Dialog)
+        End Using
+        Assert.Equal({"Datei wurde NICHT gesichert !!!"}, Modal.Messages)
         ClearIcon(P, PO)
         Using Dialog As New OpenFileDialog, Closer As Timer = Modal.Answer(Datei)
             LoadIcon(Dialog, P, PO)

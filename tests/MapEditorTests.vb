@@ -51,6 +51,10 @@ Public Class MapEditorTests
             SaveMaps(Dialog)
         End Using
         Assert.Equal(241, New FileInfo(Datei).Length)
+        Using Dialog As New SaveFileDialog, Closer As Timer = Modal.Answer(Path.Combine(NewFile(""), "Satz.map"))
+            SaveMaps(Dialog)
+        End Using
+        Assert.Equal({"Datei wurde NICHT gesichert !!!"}, Modal.Messages)
         FillMap(0)
         Using Dialog As New OpenFileDialog, Closer As Timer = Modal.Answer(Datei)
             LoadMaps(Dialog, P, PP)

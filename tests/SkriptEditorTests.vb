@@ -12,6 +12,10 @@ Public Class SkriptEditorTests
             MySaveSkript(Dialog, Text)
         End Using
         Assert.Equal("Status: Quellcode gesichert", TheSkriptText)
+        Using Dialog As New SaveFileDialog, Closer As Timer = Modal.Answer(Path.Combine(NewFile(""), "Satz.txt"))
+            MySaveSkript(Dialog, "Neu")
+        End Using
+        Assert.Equal({"Quellcode wurde NICHT gesichert !!!"}, Modal.Messages)
         Dim Geladen As String = ""
         Using Dialog As New OpenFileDialog, Closer As Timer = Modal.Answer(Datei)
             MyLoadSkript(Dialog, Geladen)

@@ -77,6 +77,10 @@ Public Class SpriteEditorTests
         Using Saved As New Bitmap(Datei)
             Assert.Equal(New Size(320, 192), Saved.Size)
         End Using
+        Using Dialog As New SaveFileDialog, Closer As Timer = Modal.Answer(Path.Combine(NewFile(""), "Satz.bmp"))
+            SaveSprite(Dialog)
+        End Using
+        Assert.Equal({"Datei wurde NICHT gesichert !!!"}, Modal.Messages)
         ClearSprite(P, PO)
         Using Dialog As New OpenFileDialog, Closer As Timer = Modal.Answer(Datei)
             LoadSprite(Dialog, P, PO)
