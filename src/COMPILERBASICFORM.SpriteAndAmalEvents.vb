@@ -4,14 +4,7 @@ Partial Public Class COMPILERBASICFORM
     Inherits System.Windows.Forms.Form
 
 
-#Region " Code-Editor "
-
-
-    '*****************************************************************
-    '*
-    '*              SECOND-PART My Tools
-    '*
-    '*****************************************************************
+#Region " Sprite- und Amal-Ereignisse "
 
     Private Sub SPRITEFILLBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
          Handles SPRITEFILLBUTTON.Click
@@ -178,10 +171,8 @@ Partial Public Class COMPILERBASICFORM
             AMALSCROLLX.Enabled = False
             AMALSCROLLY.Enabled = False
         End If
-        'fertigmachen
         AmalShowY = AMALSCROLLY.Value * 32
         AmalOffY = AMALSCROLLY.Value
-        'fertigmachen
         AmalShowX = AMALSCROLLX.Value * 32
         AmalOffX = AMALSCROLLX.Value
         AMALEDITPIC.Refresh()

@@ -1,6 +1,6 @@
 Partial Public Class COMPILERBASICFORM
     Inherits System.Windows.Forms.Form
-#Region "KARTE"
+#Region " Ereignisse "
     '------------------------------------------------------------------------------
     ' _Form_Load(instanzierung)
     '------------------------------------------------------------------------------
@@ -96,7 +96,7 @@ Partial Public Class COMPILERBASICFORM
         Call mFontEditor.MyOnScrollFONTSCROLLER(VIEWFONTPIC, EDITFONTPIC)
     End Sub
     '------------------------------------------------------------------------------
-    ' _Command4_Click (FontÜbernahme)
+    ' _ FONTCOPYBUTTON_Click (FontÜbernahme)
     '------------------------------------------------------------------------------
     Private Sub FONTCOPYBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FONTCOPYBUTTON.Click
         ' Style 1 + 32 is an OK/Cancel box with a question icon. Only a Cancel result aborts, and
@@ -108,7 +108,7 @@ Partial Public Class COMPILERBASICFORM
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     '------------------------------------------------------------------------------
-    ' _   Command5_Click (FontEinfügen)
+    ' _ FONTPASTEBUTTON_Click (FontEinfügen)
     '------------------------------------------------------------------------------
     Private Sub FONTPASTEBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FONTPASTEBUTTON.Click
         If MsgBox("Soll wirklich das Zeichen überschrieben werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
@@ -117,7 +117,7 @@ Partial Public Class COMPILERBASICFORM
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     '------------------------------------------------------------------------------
-    ' _   Command6_Click (FontLoader)
+    ' _ FONTLOADBUTTON_Click (FontLoader)
     '------------------------------------------------------------------------------
     Private Sub FONTLOADBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FONTLOADBUTTON.Click
         If MsgBox("Soll wirklich der Zeichensatz geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
@@ -126,7 +126,7 @@ Partial Public Class COMPILERBASICFORM
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     '------------------------------------------------------------------------------
-    ' _   Command7_Click (FontSaver)
+    ' _ SAVEFONTBUTTON_Click (FontSaver)
     '------------------------------------------------------------------------------
     Private Sub SAVEFONTBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SAVEFONTBUTTON.Click
         If MsgBox("Soll wirklich der Zeichensatz gespeichert werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
@@ -135,7 +135,7 @@ Partial Public Class COMPILERBASICFORM
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     '------------------------------------------------------------------------------
-    ' _ Command_13_Click (FONTEditierenFlooder)
+    ' _ FLOODFONTBUTTON_Click (FONTEditierenFlooder)
     '------------------------------------------------------------------------------
     Private Sub FLOODFONTBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FLOODFONTBUTTON.Click
         ' Flood calls act on the single selected item and Clear calls on the whole set, as the
@@ -147,7 +147,7 @@ Partial Public Class COMPILERBASICFORM
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     '------------------------------------------------------------------------------
-    ' _ Command_14_Click (FONTEditierenClear)
+    ' _ CLEARFONTBUTTON_Click (FONTEditierenClear)
     '------------------------------------------------------------------------------
     Private Sub CLEARFONTBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CLEARFONTBUTTON.Click
         If MsgBox("Soll wirklich der Zeichensatz gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
