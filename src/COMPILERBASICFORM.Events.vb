@@ -99,10 +99,9 @@ Partial Public Class COMPILERBASICFORM
     ' _ FONTCOPYBUTTON_Click (FontÜbernahme)
     '------------------------------------------------------------------------------
     Private Sub FONTCOPYBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FONTCOPYBUTTON.Click
-        ' Style 1 + 32 is an OK/Cancel box with a question icon. Only a Cancel result aborts, and
-        ' pressing Esc or closing the box also returns Cancel. The same guard precedes every copy,
-        ' paste, load, save, clear, compile and run handler below.
-        If MsgBox("Soll wirklich das Zeichen kopiert werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        ' Only a Cancel result aborts, and pressing Esc or closing the box also returns Cancel. The
+        ' same guard precedes every copy, paste, load, save, clear, compile and run handler below.
+        If MsgBox("Soll wirklich das Zeichen kopiert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mFontEditor.CopyFont(VIEWFONTPIC, EDITFONTPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -111,7 +110,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ FONTPASTEBUTTON_Click (FontEinfügen)
     '------------------------------------------------------------------------------
     Private Sub FONTPASTEBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FONTPASTEBUTTON.Click
-        If MsgBox("Soll wirklich das Zeichen überschrieben werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich das Zeichen überschrieben werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mFontEditor.PasteFont(VIEWFONTPIC, EDITFONTPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -120,7 +119,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ FONTLOADBUTTON_Click (FontLoader)
     '------------------------------------------------------------------------------
     Private Sub FONTLOADBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FONTLOADBUTTON.Click
-        If MsgBox("Soll wirklich der Zeichensatz geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Zeichensatz geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mFontEditor.LoadFont(MYOPENDIALOG, VIEWFONTPIC, EDITFONTPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -129,7 +128,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ SAVEFONTBUTTON_Click (FontSaver)
     '------------------------------------------------------------------------------
     Private Sub SAVEFONTBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SAVEFONTBUTTON.Click
-        If MsgBox("Soll wirklich der Zeichensatz gespeichert werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Zeichensatz gespeichert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mFontEditor.SaveFont(MYSAVEDIALOG)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -141,7 +140,7 @@ Partial Public Class COMPILERBASICFORM
         ' Flood calls act on the single selected item and Clear calls on the whole set, as the
         ' prompts show. FloodFont asks about one character and ClearFont about the character set.
         ' ICONCLEARBUTTON and ICONKILLBUTTON follow the same split.
-        If MsgBox("Soll wirklich das Zeichen gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich das Zeichen gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mFontEditor.FloodFont(VIEWFONTPIC, EDITFONTPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -150,7 +149,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ CLEARFONTBUTTON_Click (FONTEditierenClear)
     '------------------------------------------------------------------------------
     Private Sub CLEARFONTBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CLEARFONTBUTTON.Click
-        If MsgBox("Soll wirklich der Zeichensatz gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Zeichensatz gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mFontEditor.ClearFont(VIEWFONTPIC, EDITFONTPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -193,7 +192,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ EVENTS_DES_SKRIPT_CLEAR_BUTTONS
     '------------------------------------------------------------------------------
     Private Sub SKRIPTCLERBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SKRIPTCLERBUTTON.Click
-        If MsgBox("Soll wirklich der Quellcode gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Quellcode gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' The box is cleared directly, not through mSkriptEditor. The status text is updated so
         ' the timer reports the clear on its next tick.
@@ -206,7 +205,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ EVENTS_DES_SKRIPTLADERS
     '------------------------------------------------------------------------------
     Private Sub SKRIPTLOADERBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SKRIPTLOADERBUTTON.Click
-        If MsgBox("Soll wirklich der Quellcode geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Quellcode geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' SKRIPTEINGABETEXT.Text is a property. If MyLoadSkript takes that parameter ByRef, Visual
         ' Basic copies the new value back into the box after the call returns.
@@ -217,7 +216,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ EVENTS_DES_SKRIPTSAVERS
     '------------------------------------------------------------------------------
     Private Sub SKRIPTSAVERBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SKRIPTSAVERBUTTON.Click
-        If MsgBox("Soll wirklich der Quellcode gesichert werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Quellcode gesichert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mSkriptEditor.MySaveSkript(MYSAVEDIALOG, SKRIPTEINGABETEXT.Text)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -226,7 +225,7 @@ Partial Public Class COMPILERBASICFORM
     ' _EVENTS_DER_SKRIPTVORLAGEN
     '------------------------------------------------------------------------------
     Private Sub SKRIPTVORLAGEBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SKRIPTVORLAGEBUTTON.Click
-        If MsgBox("Soll wirklich eine Vorlage geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich eine Vorlage geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mSkriptEditor.MyVorlageSkript(MYOPENDIALOG)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -235,7 +234,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ EVENTS_DES_COMPILER_LADERS
     '------------------------------------------------------------------------------
     Private Sub MYLOADBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MYLOADBUTTON.Click
-        If MsgBox("Soll wirklich der Compiler-Code geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Compiler-Code geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' MYQUELLCODETEXT.Text is a property. If MyLoadCompile takes that parameter ByRef, Visual
         ' Basic copies the new value back into the box after the call returns.
@@ -246,7 +245,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ EVENTS_DES_COMPILER_CLEAR_BUTTONS
     '------------------------------------------------------------------------------
     Private Sub MYCLEARBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MYCLEARBUTTON.Click
-        If MsgBox("Soll der Compilercode wirklich gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll der Compilercode wirklich gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         MYQUELLCODETEXT.Text = ""
         ' The compiler clear writes its status into mSkriptEditor.TheSkriptText because that is
@@ -259,7 +258,7 @@ Partial Public Class COMPILERBASICFORM
     ' EVENTS_DES_COMPILER_UMWANDLER_UND_LADERS
     '------------------------------------------------------------------------------
     Private Sub MYCOMPILEBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MYCOMPILEBUTTON.Click
-        If MsgBox("Soll wirklich der Compilercode umgewandelt werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Compilercode umgewandelt werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' The compile action goes through MySaveCompile, with the save dialog and the current
         ' source text.
@@ -270,7 +269,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ EVENTS_DES_COMPILER_TESTEN
     '------------------------------------------------------------------------------
     Private Sub MYRUNBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MYRUNBUTTON.Click
-        If MsgBox("Soll wirklich der Compiler-Code getested werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Compiler-Code getested werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' Only the open dialog is passed here; the source text box is not handed over.
         Call mCompilerEditor.MyRunCompile(MYOPENDIALOG)
@@ -344,7 +343,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ ICONLOADBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub ICONLOADBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ICONLOADBUTTON.Click
-        If MsgBox("Soll wirklich der Iconsatz geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Iconsatz geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mIconEditor.LoadIcon(MYOPENDIALOG, VORSCHAUICONPIC, ICONSHOWPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -353,7 +352,7 @@ Partial Public Class COMPILERBASICFORM
     '_ ICONSAVEBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub ICONSAVEBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ICONSAVEBUTTON.Click
-        If MsgBox("Soll wirklich der Iconsatz gespeichert werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Iconsatz gespeichert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mIconEditor.SaveIcon(MYSAVEDIALOG)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -362,7 +361,7 @@ Partial Public Class COMPILERBASICFORM
     '    _ ICONCLEARBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub ICONCLEARBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ICONCLEARBUTTON.Click
-        If MsgBox("Soll wirklich das Icon gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich das Icon gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' This calls FloodIcon, which the prompt ties to the current icon only. The whole icon set
         ' is cleared by ICONKILLBUTTON through ClearIcon.
@@ -373,7 +372,7 @@ Partial Public Class COMPILERBASICFORM
     '_ ICONKILLBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub ICONKILLBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ICONKILLBUTTON.Click
-        If MsgBox("Soll wirklich der Iconsatz gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Iconsatz gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mIconEditor.ClearIcon(VORSCHAUICONPIC, ICONSHOWPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -382,7 +381,7 @@ Partial Public Class COMPILERBASICFORM
     '_ ICONGETBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub ICONGETBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ICONGETBUTTON.Click
-        If MsgBox("Soll wirklich das Icon kopiert werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich das Icon kopiert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mIconEditor.CopyIcon(VORSCHAUICONPIC, ICONSHOWPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -391,7 +390,7 @@ Partial Public Class COMPILERBASICFORM
     '_ ICONPUTBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub ICONPUTBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ICONPUTBUTTON.Click
-        If MsgBox("Soll wirklich das Icon überschrieben werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich das Icon überschrieben werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mIconEditor.PasteIcon(VORSCHAUICONPIC, ICONSHOWPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -408,7 +407,7 @@ Partial Public Class COMPILERBASICFORM
     ' _ ICONLOADEDITMAPBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub ICONLOADEDITMAPBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ICONLOADEDITMAPBUTTON.Click
-        If MsgBox("Soll wirklich der Iconsatz geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich der Iconsatz geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' This loads an icon set through mMapEditor, separate from the set mIconEditor loads in
         ' ICONLOADBUTTON_Click. The prompt text is the same for both.
@@ -494,7 +493,7 @@ Partial Public Class COMPILERBASICFORM
     '_ MAPCLEARBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub MAPCLEARBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAPCLEARBUTTON.Click
-        If MsgBox("Soll wirklich die Karte gelöscht werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich die Karte gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' FloodMap acts on the whole map, as its prompt states.
         Call mMapEditor.FloodMap(MAPEDITSHOWPIC, MAPEDITPIC)
@@ -504,7 +503,7 @@ Partial Public Class COMPILERBASICFORM
     '_ MAPLOADBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub MAPLOADBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAPLOADBUTTON.Click
-        If MsgBox("Soll wirklich die Karte geladen werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich die Karte geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mMapEditor.LoadMaps(MYOPENDIALOG, MAPEDITSHOWPIC, MAPEDITPIC)
         Cursor = System.Windows.Forms.Cursors.Default
@@ -513,7 +512,7 @@ Partial Public Class COMPILERBASICFORM
     '_ MAPSAVEBUTTON_Click
     '------------------------------------------------------------------------------
     Private Sub MAPSAVEBUTTON_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MAPSAVEBUTTON.Click
-        If MsgBox("Soll wirklich die Karte gespeichert werden ???", 1 + 32, "Programm-Meldung") = vbCancel Then Exit Sub
+        If MsgBox("Soll wirklich die Karte gespeichert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Call mMapEditor.SaveMaps(MYSAVEDIALOG)
         Cursor = System.Windows.Forms.Cursors.Default

@@ -8,10 +8,9 @@ Partial Public Class COMPILERBASICFORM
 
     Private Sub SPRITEFILLBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
          Handles SPRITEFILLBUTTON.Click
-        ' Style 33 is OK/Cancel with a question icon, and 2 is Cancel, so only OK goes on. Closing
-        ' the box with Escape also returns Cancel. The same check guards every destructive or file
-        ' action below.
-        If MsgBox("Soll wirklich der Sprite gelöscht werden ???", 33, "Programm-Meldung") = 2 Then
+        ' Only OK goes on; closing the box with Escape also returns Cancel. The same check guards
+        ' every destructive or file action below.
+        If MsgBox("Soll wirklich der Sprite gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then
             Exit Sub
         End If
         ' The wait cursor is set back only when the call returns normally, so it stays up for the
@@ -22,7 +21,7 @@ Partial Public Class COMPILERBASICFORM
     End Sub
     Private Sub SPRITECLEARBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
          Handles SPRITECLEARBUTTON.Click
-        If MsgBox("Soll wirklich der Spritesatz gelöscht werden ???", 33, "Programm-Meldung") = 2 Then
+        If MsgBox("Soll wirklich der Spritesatz gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
@@ -31,7 +30,7 @@ Partial Public Class COMPILERBASICFORM
     End Sub
     Private Sub SPRITEGETBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
          Handles SPRITEGETBUTTON.Click
-        If MsgBox("Soll wirklich der Sprite kopiert werden ???", 33, "Programm-Meldung") = 2 Then
+        If MsgBox("Soll wirklich der Sprite kopiert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
@@ -40,7 +39,7 @@ Partial Public Class COMPILERBASICFORM
     End Sub
     Private Sub SPRITEPUTBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
          Handles SPRITEPUTBUTTON.Click
-        If MsgBox("Soll wirklich der Sprite überschrieben werden ???", 33, "Programm-Meldung") = 2 Then
+        If MsgBox("Soll wirklich der Sprite überschrieben werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
@@ -49,14 +48,14 @@ Partial Public Class COMPILERBASICFORM
     End Sub
     Private Sub LOADSPRITEBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
           Handles LOADSPRITEBUTTON.Click
-        If MsgBox("Soll wirklich der Spritesatz geladen werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich der Spritesatz geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         LoadSprite(MYOPENDIALOG, SPRITEEDITSHOWPIC, SPRITEEDITPIC)
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub SPRITESAVEBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
            Handles SPRITESAVEBUTTON.Click
-        If MsgBox("Soll wirklich der Spritesatz gespeichert werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich der Spritesatz gespeichert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         SaveSprite(MYSAVEDIALOG)
         Me.Cursor = Cursors.Default
@@ -69,7 +68,7 @@ Partial Public Class COMPILERBASICFORM
 
     Private Sub IMPORTAMALICONBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
           Handles IMPORTAMALICONBUTTON.Click
-        If MsgBox("Soll wirklich der Iconsatz geladen werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich der Iconsatz geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         LoadAmalIcon(MYOPENDIALOG)
         ' Both pictures are repainted after an import so they show the new data. The save handlers
@@ -81,7 +80,7 @@ Partial Public Class COMPILERBASICFORM
 
     Private Sub AMALIMPORTSPRITEBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles AMALIMPORTSPRITEBUTTON.Click
-        If MsgBox("Soll wirklich der Spritesatz geladen werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich der Spritesatz geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         LoadAmalSprite(MYOPENDIALOG)
         AMALEDITPIC.Refresh()
@@ -90,7 +89,7 @@ Partial Public Class COMPILERBASICFORM
     End Sub
     Private Sub IMPORTAMALMAPBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
       Handles IMPORTAMALMAPBUTTON.Click
-        If MsgBox("Soll wirklich die Karte geladen werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich die Karte geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         LoadAmalMaps(MYOPENDIALOG)
         AMALEDITPIC.Refresh()
@@ -100,7 +99,7 @@ Partial Public Class COMPILERBASICFORM
 
     Private Sub AMALLOADBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles AMALLOADBUTTON.Click
-        If MsgBox("Soll wirklich die Amal geladen werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich die Amal geladen werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         LoadAmals(MYOPENDIALOG)
         AMALEDITPIC.Refresh()
@@ -109,14 +108,14 @@ Partial Public Class COMPILERBASICFORM
     End Sub
     Private Sub AMALSAVEBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
          Handles AMALSAVEBUTTON.Click
-        If MsgBox("Soll wirklich die Amal gespeichert werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich die Amal gespeichert werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         SaveAmals(MYSAVEDIALOG)
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub AMALCLEARBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
       Handles AMALCLEARBUTTON.Click
-        If MsgBox("Soll wirklich die Amal gelöscht werden ???", 33, "Programm-Meldung") = 2 Then Exit Sub
+        If MsgBox("Soll wirklich die Amal gelöscht werden ???", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programm-Meldung") = vbCancel Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         FloodAmal()
         AMALEDITPIC.Refresh()

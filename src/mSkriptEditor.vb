@@ -12,7 +12,7 @@ Module mSkriptEditor
         Dim TheId_ap As Integer
         TheId_ap = Shell(MKRunApp, AppWinStyle.NormalFocus)
         If TheId_ap = Nothing Then
-            MsgBox("App kann NICHT, gestarted werden !!!", 64, "Programm-Meldung")
+            MsgBox("App kann NICHT, gestarted werden !!!", MsgBoxStyle.Information, "Programm-Meldung")
         End If
     End Sub
 
@@ -56,7 +56,7 @@ Module mSkriptEditor
         TheDialog.FileName = ""
         ' Empty text is refused before the dialog opens.
         If TheText = "" Then
-            MsgBox("Quellcode wurde NICHT angegeben !!! ", 64, "Programm-Meldung")
+            MsgBox("Quellcode wurde NICHT angegeben !!! ", MsgBoxStyle.Information, "Programm-Meldung")
             Exit Sub
         End If
         TheDialog.ShowDialog()
@@ -67,7 +67,7 @@ Module mSkriptEditor
             TheSkriptText = "Status: Quellcode gesichert"
             Beep()
         Catch ex As Exception
-            MsgBox("Quellcode wurde NICHT gesichert !!!", 64, "Programm-Meldung")
+            MsgBox("Quellcode wurde NICHT gesichert !!!", MsgBoxStyle.Information, "Programm-Meldung")
         End Try
     End Sub
 

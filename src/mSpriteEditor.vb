@@ -318,7 +318,7 @@ Module mSpriteEditor
         On Error Resume Next
 
         If DummySperr Then
-            MsgBox(" Copy-Buffer ist noch voll !!!", 64, "Programm-Meldung")
+            MsgBox(" Copy-Buffer ist noch voll !!!", MsgBoxStyle.Information, "Programm-Meldung")
             Exit Sub
         End If
         DummyCopy = New Bitmap(32, 32)
@@ -338,7 +338,7 @@ Module mSpriteEditor
         On Error Resume Next
 
         If Not DummySperr Then
-            MsgBox("Copy-Buffer ist noch lehr !!!", 64, "Programm-Meldung")
+            MsgBox("Copy-Buffer ist noch lehr !!!", MsgBoxStyle.Information, "Programm-Meldung")
             Exit Sub
         End If
         CopyPixel(DummyCopy, 0, 0, BitMapSpriteKomplett, SpritePotX(SpriteNummerWahl), SpritePotY(SpriteNummerWahl), 32, 32, False)
@@ -372,7 +372,7 @@ Module mSpriteEditor
             SaveSpritess(TheDialog.FileName)
             Beep()
         Catch ex As Exception
-            MsgBox("Datei wurde NICHT gesichert !!!", 64, "Programm-Meldung")
+            MsgBox("Datei wurde NICHT gesichert !!!", MsgBoxStyle.Information, "Programm-Meldung")
         End Try
     End Sub
 
