@@ -14,7 +14,7 @@ Partial Class BOKREADERFORM
         End If
         MyBase.Dispose(disposing)
     End Sub
-    Friend WithEvents TheFrameOtherLi As System.Windows.Forms.GroupBox
+    Friend WithEvents TheFrame As System.Windows.Forms.GroupBox
     Friend WithEvents BOKREADERTEXT As System.Windows.Forms.TextBox
     Friend WithEvents MYBUTTON As System.Windows.Forms.Button
     Friend WithEvents MYOTHERTIP As System.Windows.Forms.ToolTip
@@ -29,22 +29,22 @@ Partial Class BOKREADERFORM
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(BOKREADERFORM))
-        Me.TheFrameOtherLi = New System.Windows.Forms.GroupBox
+        Me.TheFrame = New System.Windows.Forms.GroupBox
         Me.MYBUTTON = New System.Windows.Forms.Button
         Me.BOKREADERTEXT = New System.Windows.Forms.TextBox
         Me.MYOTHERTIP = New System.Windows.Forms.ToolTip(Me.components)
-        Me.TheFrameOtherLi.SuspendLayout()
+        Me.TheFrame.SuspendLayout()
         Me.SuspendLayout()
         '
-        'TheFrameOtherLi
+        'TheFrame
         '
-        Me.TheFrameOtherLi.Controls.Add(Me.MYBUTTON)
-        Me.TheFrameOtherLi.Controls.Add(Me.BOKREADERTEXT)
-        Me.TheFrameOtherLi.Location = New System.Drawing.Point(8, 8)
-        Me.TheFrameOtherLi.Name = "TheFrameOtherLi"
-        Me.TheFrameOtherLi.Size = New System.Drawing.Size(632, 424)
-        Me.TheFrameOtherLi.TabIndex = 0
-        Me.TheFrameOtherLi.TabStop = False
+        Me.TheFrame.Controls.Add(Me.MYBUTTON)
+        Me.TheFrame.Controls.Add(Me.BOKREADERTEXT)
+        Me.TheFrame.Location = New System.Drawing.Point(8, 8)
+        Me.TheFrame.Name = "TheFrame"
+        Me.TheFrame.Size = New System.Drawing.Size(632, 424)
+        Me.TheFrame.TabIndex = 0
+        Me.TheFrame.TabStop = False
         '
         'MYBUTTON
         '
@@ -76,14 +76,14 @@ Partial Class BOKREADERFORM
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(650, 439)
-        Me.Controls.Add(Me.TheFrameOtherLi)
+        Me.Controls.Add(Me.TheFrame)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.Name = "BOKREADERFORM"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Simpler Reader:"
-        Me.TheFrameOtherLi.ResumeLayout(False)
+        Me.TheFrame.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

@@ -25,7 +25,7 @@ Partial Class COMPILERBASICFORM
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents MAPSAVEBUTTON As System.Windows.Forms.Button
     Friend WithEvents AMALDUALPLAYFIELDCHECK As System.Windows.Forms.CheckBox
-    Friend WithEvents AMAHLSCHOWPIC As System.Windows.Forms.PictureBox
+    Friend WithEvents AMALSHOWPIC As System.Windows.Forms.PictureBox
     Friend WithEvents AMALWAHLTEXT As System.Windows.Forms.TextBox
     Friend WithEvents AMALWAHLSCROLL As System.Windows.Forms.HScrollBar
     Friend WithEvents MAPLOADBUTTON As System.Windows.Forms.Button
@@ -43,8 +43,8 @@ Partial Class COMPILERBASICFORM
     Friend WithEvents YSCROLLPIC As System.Windows.Forms.VScrollBar
     Friend WithEvents MAPEDITPIC As System.Windows.Forms.PictureBox
     Friend WithEvents AMALEDITPIC As System.Windows.Forms.PictureBox
-    Friend WithEvents VFeryOther As System.Windows.Forms.GroupBox
-    Friend WithEvents OPther As System.Windows.Forms.GroupBox
+    Friend WithEvents KartenFrame As System.Windows.Forms.GroupBox
+    Friend WithEvents FontFrame As System.Windows.Forms.GroupBox
     Friend WithEvents ICONPUTBUTTON As System.Windows.Forms.Button
     Friend WithEvents ICONGETBUTTON As System.Windows.Forms.Button
     Friend WithEvents ICONCOLWAHLPIC As System.Windows.Forms.PictureBox

@@ -9,7 +9,7 @@ Partial Public Class COMPILERBASICFORM
         Me.ViewportTap = New System.Windows.Forms.TabPage
         Me.TheFrame = New System.Windows.Forms.GroupBox
         Me.AMALDUALPLAYFIELDCHECK = New System.Windows.Forms.CheckBox
-        Me.AMAHLSCHOWPIC = New System.Windows.Forms.PictureBox
+        Me.AMALSHOWPIC = New System.Windows.Forms.PictureBox
         Me.AMALWAHLTEXT = New System.Windows.Forms.TextBox
         Me.AMALWAHLSCROLL = New System.Windows.Forms.HScrollBar
         Me.Label27 = New System.Windows.Forms.Label
@@ -26,7 +26,7 @@ Partial Public Class COMPILERBASICFORM
         Me.AMALSCROLLX = New System.Windows.Forms.HScrollBar
         Me.AMALEDITPIC = New System.Windows.Forms.PictureBox
         Me.KartenTap = New System.Windows.Forms.TabPage
-        Me.VFeryOther = New System.Windows.Forms.GroupBox
+        Me.KartenFrame = New System.Windows.Forms.GroupBox
         Me.MAPCHECKER = New System.Windows.Forms.CheckBox
         Me.MAPCLEARBUTTON = New System.Windows.Forms.Button
         Me.MAPSAVEBUTTON = New System.Windows.Forms.Button
@@ -52,7 +52,7 @@ Partial Public Class COMPILERBASICFORM
         Me.Label4 = New System.Windows.Forms.Label
         Me.EDITFONTPIC = New System.Windows.Forms.PictureBox
         Me.VIEWFONTPIC = New System.Windows.Forms.PictureBox
-        Me.OPther = New System.Windows.Forms.GroupBox
+        Me.FontFrame = New System.Windows.Forms.GroupBox
         Me.FONTCOLORWAHL = New System.Windows.Forms.PictureBox
         Me.FONTCOLORPIC = New System.Windows.Forms.PictureBox
         Me.FONTSCROLLER = New System.Windows.Forms.HScrollBar
@@ -129,9 +129,9 @@ Partial Public Class COMPILERBASICFORM
         Me.ViewportTap.SuspendLayout()
         Me.TheFrame.SuspendLayout()
         Me.KartenTap.SuspendLayout()
-        Me.VFeryOther.SuspendLayout()
+        Me.KartenFrame.SuspendLayout()
         Me.FontTap.SuspendLayout()
-        Me.OPther.SuspendLayout()
+        Me.FontFrame.SuspendLayout()
         Me.IconTap.SuspendLayout()
         Me.SpriteTap.SuspendLayout()
         Me.SkriptTap.SuspendLayout()
@@ -170,7 +170,7 @@ Partial Public Class COMPILERBASICFORM
         'TheFrame
         '
         Me.TheFrame.Controls.Add(Me.AMALDUALPLAYFIELDCHECK)
-        Me.TheFrame.Controls.Add(Me.AMAHLSCHOWPIC)
+        Me.TheFrame.Controls.Add(Me.AMALSHOWPIC)
         Me.TheFrame.Controls.Add(Me.AMALWAHLTEXT)
         Me.TheFrame.Controls.Add(Me.AMALWAHLSCROLL)
         Me.TheFrame.Controls.Add(Me.Label27)
@@ -204,15 +204,15 @@ Partial Public Class COMPILERBASICFORM
         Me.AMALDUALPLAYFIELDCHECK.Text = "DualPlayfield"
         Me.MYTIP.SetToolTip(Me.AMALDUALPLAYFIELDCHECK, "Schaltet um zwischen Dual-Playfield ... ( An / Aus )")
         '
-        'AMAHLSCHOWPIC
+        'AMALSHOWPIC
         '
-        Me.AMAHLSCHOWPIC.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.AMAHLSCHOWPIC.Location = New System.Drawing.Point(216, 384)
-        Me.AMAHLSCHOWPIC.Name = "AMAHLSCHOWPIC"
-        Me.AMAHLSCHOWPIC.Size = New System.Drawing.Size(32, 32)
-        Me.AMAHLSCHOWPIC.TabIndex = 16
-        Me.AMAHLSCHOWPIC.TabStop = False
-        Me.MYTIP.SetToolTip(Me.AMAHLSCHOWPIC, "Zeigt das gewählte Amal an ...")
+        Me.AMALSHOWPIC.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.AMALSHOWPIC.Location = New System.Drawing.Point(216, 384)
+        Me.AMALSHOWPIC.Name = "AMALSHOWPIC"
+        Me.AMALSHOWPIC.Size = New System.Drawing.Size(32, 32)
+        Me.AMALSHOWPIC.TabIndex = 16
+        Me.AMALSHOWPIC.TabStop = False
+        Me.MYTIP.SetToolTip(Me.AMALSHOWPIC, "Zeigt das gewählte Amal an ...")
         '
         'AMALWAHLTEXT
         '
@@ -358,7 +358,7 @@ Partial Public Class COMPILERBASICFORM
         'KartenTap
         '
         Me.KartenTap.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.KartenTap.Controls.Add(Me.VFeryOther)
+        Me.KartenTap.Controls.Add(Me.KartenFrame)
         Me.KartenTap.Location = New System.Drawing.Point(4, 22)
         Me.KartenTap.Name = "KartenTap"
         Me.KartenTap.Size = New System.Drawing.Size(384, 446)
@@ -366,28 +366,28 @@ Partial Public Class COMPILERBASICFORM
         Me.KartenTap.Text = "Karte"
         Me.KartenTap.ToolTipText = "Karten-Editor"
         '
-        'VFeryOther
+        'KartenFrame
         '
-        Me.VFeryOther.Controls.Add(Me.MAPCHECKER)
-        Me.VFeryOther.Controls.Add(Me.MAPCLEARBUTTON)
-        Me.VFeryOther.Controls.Add(Me.MAPSAVEBUTTON)
-        Me.VFeryOther.Controls.Add(Me.MAPLOADBUTTON)
-        Me.VFeryOther.Controls.Add(Me.Label18)
-        Me.VFeryOther.Controls.Add(Me.BAUTEILMAPTEXT)
-        Me.VFeryOther.Controls.Add(Me.Label17)
-        Me.VFeryOther.Controls.Add(Me.Label16)
-        Me.VFeryOther.Controls.Add(Me.Label15)
-        Me.VFeryOther.Controls.Add(Me.MAPEDITSHOWPIC)
-        Me.VFeryOther.Controls.Add(Me.MAPBAUTEILSCROLL)
-        Me.VFeryOther.Controls.Add(Me.ICONLOADEDITMAPBUTTON)
-        Me.VFeryOther.Controls.Add(Me.XSCROLLPIC)
-        Me.VFeryOther.Controls.Add(Me.YSCROLLPIC)
-        Me.VFeryOther.Controls.Add(Me.MAPEDITPIC)
-        Me.VFeryOther.Location = New System.Drawing.Point(8, 8)
-        Me.VFeryOther.Name = "VFeryOther"
-        Me.VFeryOther.Size = New System.Drawing.Size(360, 432)
-        Me.VFeryOther.TabIndex = 0
-        Me.VFeryOther.TabStop = False
+        Me.KartenFrame.Controls.Add(Me.MAPCHECKER)
+        Me.KartenFrame.Controls.Add(Me.MAPCLEARBUTTON)
+        Me.KartenFrame.Controls.Add(Me.MAPSAVEBUTTON)
+        Me.KartenFrame.Controls.Add(Me.MAPLOADBUTTON)
+        Me.KartenFrame.Controls.Add(Me.Label18)
+        Me.KartenFrame.Controls.Add(Me.BAUTEILMAPTEXT)
+        Me.KartenFrame.Controls.Add(Me.Label17)
+        Me.KartenFrame.Controls.Add(Me.Label16)
+        Me.KartenFrame.Controls.Add(Me.Label15)
+        Me.KartenFrame.Controls.Add(Me.MAPEDITSHOWPIC)
+        Me.KartenFrame.Controls.Add(Me.MAPBAUTEILSCROLL)
+        Me.KartenFrame.Controls.Add(Me.ICONLOADEDITMAPBUTTON)
+        Me.KartenFrame.Controls.Add(Me.XSCROLLPIC)
+        Me.KartenFrame.Controls.Add(Me.YSCROLLPIC)
+        Me.KartenFrame.Controls.Add(Me.MAPEDITPIC)
+        Me.KartenFrame.Location = New System.Drawing.Point(8, 8)
+        Me.KartenFrame.Name = "KartenFrame"
+        Me.KartenFrame.Size = New System.Drawing.Size(360, 432)
+        Me.KartenFrame.TabIndex = 0
+        Me.KartenFrame.TabStop = False
         '
         'MAPCHECKER
         '
@@ -545,7 +545,7 @@ Partial Public Class COMPILERBASICFORM
         Me.FontTap.Controls.Add(Me.Label4)
         Me.FontTap.Controls.Add(Me.EDITFONTPIC)
         Me.FontTap.Controls.Add(Me.VIEWFONTPIC)
-        Me.FontTap.Controls.Add(Me.OPther)
+        Me.FontTap.Controls.Add(Me.FontFrame)
         Me.FontTap.Location = New System.Drawing.Point(4, 22)
         Me.FontTap.Name = "FontTap"
         Me.FontTap.Size = New System.Drawing.Size(384, 446)
@@ -636,21 +636,21 @@ Partial Public Class COMPILERBASICFORM
         Me.VIEWFONTPIC.TabStop = False
         Me.MYTIP.SetToolTip(Me.VIEWFONTPIC, "Zeigt Fontzeichen-Vorschau an")
         '
-        'OPther
+        'FontFrame
         '
-        Me.OPther.Controls.Add(Me.FONTCOLORWAHL)
-        Me.OPther.Controls.Add(Me.FONTCOLORPIC)
-        Me.OPther.Controls.Add(Me.FONTSCROLLER)
-        Me.OPther.Controls.Add(Me.FONTNUBERTEXT)
-        Me.OPther.Controls.Add(Me.FLOODFONTBUTTON)
-        Me.OPther.Controls.Add(Me.CLEARFONTBUTTON)
-        Me.OPther.Controls.Add(Me.FONTLOADBUTTON)
-        Me.OPther.Controls.Add(Me.SAVEFONTBUTTON)
-        Me.OPther.Location = New System.Drawing.Point(8, 8)
-        Me.OPther.Name = "OPther"
-        Me.OPther.Size = New System.Drawing.Size(360, 432)
-        Me.OPther.TabIndex = 11
-        Me.OPther.TabStop = False
+        Me.FontFrame.Controls.Add(Me.FONTCOLORWAHL)
+        Me.FontFrame.Controls.Add(Me.FONTCOLORPIC)
+        Me.FontFrame.Controls.Add(Me.FONTSCROLLER)
+        Me.FontFrame.Controls.Add(Me.FONTNUBERTEXT)
+        Me.FontFrame.Controls.Add(Me.FLOODFONTBUTTON)
+        Me.FontFrame.Controls.Add(Me.CLEARFONTBUTTON)
+        Me.FontFrame.Controls.Add(Me.FONTLOADBUTTON)
+        Me.FontFrame.Controls.Add(Me.SAVEFONTBUTTON)
+        Me.FontFrame.Location = New System.Drawing.Point(8, 8)
+        Me.FontFrame.Name = "FontFrame"
+        Me.FontFrame.Size = New System.Drawing.Size(360, 432)
+        Me.FontFrame.TabIndex = 11
+        Me.FontFrame.TabStop = False
         '
         'FONTCOLORWAHL
         '
@@ -1386,9 +1386,9 @@ Partial Public Class COMPILERBASICFORM
         Me.ViewportTap.ResumeLayout(False)
         Me.TheFrame.ResumeLayout(False)
         Me.KartenTap.ResumeLayout(False)
-        Me.VFeryOther.ResumeLayout(False)
+        Me.KartenFrame.ResumeLayout(False)
         Me.FontTap.ResumeLayout(False)
-        Me.OPther.ResumeLayout(False)
+        Me.FontFrame.ResumeLayout(False)
         Me.IconTap.ResumeLayout(False)
         Me.SpriteTap.ResumeLayout(False)
         Me.SkriptTap.ResumeLayout(False)

@@ -74,7 +74,7 @@ Partial Public Class COMPILERBASICFORM
         ' Both pictures are repainted after an import so they show the new data. The save handlers
         ' change nothing on screen and skip this.
         AMALEDITPIC.Refresh()
-        AMAHLSCHOWPIC.Refresh()
+        AMALSHOWPIC.Refresh()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -84,7 +84,7 @@ Partial Public Class COMPILERBASICFORM
         Me.Cursor = Cursors.WaitCursor
         LoadAmalSprite(MYOPENDIALOG)
         AMALEDITPIC.Refresh()
-        AMAHLSCHOWPIC.Refresh()
+        AMALSHOWPIC.Refresh()
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub IMPORTAMALMAPBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -93,7 +93,7 @@ Partial Public Class COMPILERBASICFORM
         Me.Cursor = Cursors.WaitCursor
         LoadAmalMaps(MYOPENDIALOG)
         AMALEDITPIC.Refresh()
-        AMAHLSCHOWPIC.Refresh()
+        AMALSHOWPIC.Refresh()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -103,7 +103,7 @@ Partial Public Class COMPILERBASICFORM
         Me.Cursor = Cursors.WaitCursor
         LoadAmals(MYOPENDIALOG)
         AMALEDITPIC.Refresh()
-        AMAHLSCHOWPIC.Refresh()
+        AMALSHOWPIC.Refresh()
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub AMALSAVEBUTTON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -119,7 +119,7 @@ Partial Public Class COMPILERBASICFORM
         Me.Cursor = Cursors.WaitCursor
         FloodAmal()
         AMALEDITPIC.Refresh()
-        AMAHLSCHOWPIC.Refresh()
+        AMALSHOWPIC.Refresh()
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub AMALWAHLSCROLL_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) _
@@ -130,7 +130,7 @@ Partial Public Class COMPILERBASICFORM
         AmalNummerWahl = AMALWAHLSCROLL.Value
         MyOnScrollAMALSCROLLER()
         AMALEDITPIC.Refresh()
-        AMAHLSCHOWPIC.Refresh()
+        AMALSHOWPIC.Refresh()
     End Sub
     Private Sub AMALSCROLLX_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) _
         Handles AMALSCROLLX.Scroll
@@ -178,8 +178,8 @@ Partial Public Class COMPILERBASICFORM
         Beep()
     End Sub
 
-    Private Sub AMAHLSCHOWPIC_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) _
-        Handles AMAHLSCHOWPIC.Paint
+    Private Sub AMALSHOWPIC_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) _
+        Handles AMALSHOWPIC.Paint
         MyOnPaintVIEWamalPIC(e.Graphics)
         ' Every repaint of the view picture also forces the edit picture to repaint. Handlers that
         ' refresh both pictures therefore repaint the edit picture twice.

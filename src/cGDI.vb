@@ -122,21 +122,21 @@ Public Class cGDI
         MyZGraph.Clear(Farbe)
     End Sub
     Public Sub SchaueZBuffer(ByVal X As Integer, ByVal Y As Integer)
-        Dim DummySourceRect, DummyDestinationRect As New Rectangle
-        DummySourceRect.X = 0
-        DummySourceRect.Y = 0
-        DummySourceRect.Width = MyBreite
-        DummySourceRect.Height = MyHöhe
-        DummyDestinationRect.X = X
-        DummyDestinationRect.Y = Y
+        Dim DummyDestinationRect, DummySourceRect As New Rectangle
+        DummyDestinationRect.X = 0
+        DummyDestinationRect.Y = 0
         DummyDestinationRect.Width = MyBreite
         DummyDestinationRect.Height = MyHöhe
+        DummySourceRect.X = X
+        DummySourceRect.Y = Y
+        DummySourceRect.Width = MyBreite
+        DummySourceRect.Height = MyHöhe
         ' This overload takes the destination first: the back-buffer-sized window at (X, Y) in the
         ' Z buffer is drawn at (0, 0) of the back buffer. X from 0 to MyBreite and Y from 0 to
         ' MyHöhe keep the window inside the Z buffer.
-        MyGraphic.DrawImage(MyZBuffer, DummySourceRect, DummyDestinationRect, GraphicsUnit.Pixel)
-        DummySourceRect = Nothing
+        MyGraphic.DrawImage(MyZBuffer, DummyDestinationRect, DummySourceRect, GraphicsUnit.Pixel)
         DummyDestinationRect = Nothing
+        DummySourceRect = Nothing
     End Sub
     Public Sub KopiereZBitMap(ByVal Nummer As Byte, ByVal AnX As Integer, ByVal AnY As Integer, ByVal VonX As Integer, ByVal VonY As Integer, ByVal VonBreite As Integer, ByVal VonHöhe As Integer)
         Dim DummyRect As New Rectangle

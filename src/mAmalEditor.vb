@@ -145,18 +145,18 @@ Module mAmalEditor
 
     End Sub
     Public Sub LoadAmalIcons(ByVal DateiName As String)
-        Dim BitMapAmalKomplettIcons As Bitmap
+        Dim DummyDateiLoad As Bitmap
         ' Errors are skipped, so an unreadable image gives no message.
         On Error Resume Next
 
         Dim DummyBild As Image = Image.FromFile(DateiName)
-        BitMapAmalKomplettIcons = New Bitmap(DummyBild)
+        DummyDateiLoad = New Bitmap(DummyBild)
         DummyBild.Dispose()
 
-        CopyPixel(BitMapAmalKomplettIcons, 0, 0, BitMapAmalKomplettIcon, 0, 0, 320, 128, False)
+        CopyPixel(DummyDateiLoad, 0, 0, BitMapAmalKomplettIcon, 0, 0, 320, 128, False)
 
-        BitMapAmalKomplettIcons.Dispose()
-        BitMapAmalKomplettIcons = Nothing
+        DummyDateiLoad.Dispose()
+        DummyDateiLoad = Nothing
 
 
     End Sub
@@ -168,25 +168,25 @@ Module mAmalEditor
             Exit Sub
         End If
 
-        LoadAmalSpritess(TheDialog.FileName)
+        LoadAmalSprites(TheDialog.FileName)
 
         Beep()
 
     End Sub
 
-    Public Sub LoadAmalSpritess(ByVal DateiName As String)
-        Dim BitMapAmalKomplettSprites As Bitmap
+    Public Sub LoadAmalSprites(ByVal DateiName As String)
+        Dim DummyDateiLoad As Bitmap
         On Error Resume Next
         Dim DummyBild As Image = Image.FromFile(DateiName)
-        BitMapAmalKomplettSprites = New Bitmap(DummyBild)
+        DummyDateiLoad = New Bitmap(DummyBild)
         DummyBild.Dispose()
 
-        CopyPixel(BitMapAmalKomplettSprites, 0, 0, BitMapAmalKomplettSprite, 0, 0, 320, 192, False)
+        CopyPixel(DummyDateiLoad, 0, 0, BitMapAmalKomplettSprite, 0, 0, 320, 192, False)
         ' Refreshes the preview so it shows the chosen sprite from the newly loaded sheet.
         CopyPixel(BitMapAmalKomplettSprite, AmalIPotXSprite(AmalNummerWahl), AmalIPotYSprite(AmalNummerWahl), BitMapAmalShow, 0, 0, 32, 32, False)
 
-        BitMapAmalKomplettSprites.Dispose()
-        BitMapAmalKomplettSprites = Nothing
+        DummyDateiLoad.Dispose()
+        DummyDateiLoad = Nothing
 
     End Sub
     Public Sub LoadAmalMaps(ByVal TheDialog As FileDialog)
@@ -319,16 +319,16 @@ Module mAmalEditor
 
         Dim I As Integer
         Dim Jk As Integer
-        Dim MyRect3 As Rectangle
+        Dim ViewRect As Rectangle
         Dim GridPen As New Pen(Color.DarkGray)
 
         Dim MX, MY As Integer
         G.Clear(Color.Black)
 
-        MyRect3.X = OX
-        MyRect3.Y = OY
-        MyRect3.Width = 320
-        MyRect3.Height = 192
+        ViewRect.X = OX
+        ViewRect.Y = OY
+        ViewRect.Width = 320
+        ViewRect.Height = 192
 
         Jk = 0
         ' Only cells 0 to 239 form the 20 by 12 grid, so the extra 241st buffer byte is loaded and
@@ -346,7 +346,7 @@ Module mAmalEditor
 
         ' Only the 320 by 192 window of the 640 by 384 grid image that starts at (OX, OY) is
         ' shown.
-        G.DrawImage(BitMapAmalKomplett, 0, 0, MyRect3, GraphicsUnit.Pixel)
+        G.DrawImage(BitMapAmalKomplett, 0, 0, ViewRect, GraphicsUnit.Pixel)
         MX = 0
         MY = 0
 

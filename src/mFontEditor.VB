@@ -346,33 +346,33 @@ Module mFontEditor
         On Error Resume Next
 
         Dim DummyBild As Image = Image.FromFile(DateiName)
-        Dim DummyCopy As New Bitmap(DummyBild)
+        Dim DummyDateiLoad As New Bitmap(DummyBild)
         '   die Datei wieder freigeben
         DummyBild.Dispose()
 
-        CopyPixel(DummyCopy, 0, 0, BitMapFontKomplett, 0, 0, 320, 32, False)
+        CopyPixel(DummyDateiLoad, 0, 0, BitMapFontKomplett, 0, 0, 320, 32, False)
         'RePaint
         CopyPixel(BitMapFontKomplett, FontPotX(FontNummerWahl), FontPotY(FontNummerWahl), BitMapFontShow, 0, 0, 16, 16, False)
         '   den Ram-Pic wieder freigeben
-        DummyCopy.Dispose()
-        DummyCopy = Nothing
+        DummyDateiLoad.Dispose()
+        DummyDateiLoad = Nothing
         P.Refresh()
         PP.Refresh()
 
     End Sub
     Public Sub SaveFonts(ByVal DateiName As String)
 
-        Dim DummyCopy As New Bitmap(320, 32)
-        Dim DummyCopyG As Graphics = Graphics.FromImage(DummyCopy)
+        Dim DummyDateiSave As New Bitmap(320, 32)
+        Dim DummyDateiSaveG As Graphics = Graphics.FromImage(DummyDateiSave)
 
-        DummyCopyG.Clear(Color.Black)
+        DummyDateiSaveG.Clear(Color.Black)
 
-        CopyPixel(BitMapFontKomplett, 0, 0, DummyCopy, 0, 0, 320, 32, False)
-        DummyCopy.Save(DateiName, ImageFormat.Bmp)
+        CopyPixel(BitMapFontKomplett, 0, 0, DummyDateiSave, 0, 0, 320, 32, False)
+        DummyDateiSave.Save(DateiName, ImageFormat.Bmp)
         '   den Ram-Pic wieder freigeben
-        DummyCopyG.Dispose()
-        DummyCopy.Dispose()
-        DummyCopy = Nothing
+        DummyDateiSaveG.Dispose()
+        DummyDateiSave.Dispose()
+        DummyDateiSave = Nothing
 
     End Sub
     Public Sub FloodFont(ByVal P As PictureBox, ByVal PP As PictureBox)

@@ -285,13 +285,13 @@ Module mIconEditor
     ''' </summary>
     Sub LoadIcons(ByVal DateiName As String, ByVal P As Windows.Forms.PictureBox, ByVal PP As Windows.Forms.PictureBox)
         On Error Resume Next
-        Dim ABMbild As Image = Image.FromFile(DateiName)
-        Dim ABMweg As New Bitmap(ABMbild)
-        ABMbild.Dispose()
-        CopyPixel(ABMweg, 0, 0, BitMapIconKomplett, 0, 0, 320, 128, False)
+        Dim DummyBild As Image = Image.FromFile(DateiName)
+        Dim DummyDateiLoad As New Bitmap(DummyBild)
+        DummyBild.Dispose()
+        CopyPixel(DummyDateiLoad, 0, 0, BitMapIconKomplett, 0, 0, 320, 128, False)
         ' Reloads the selected tile from the new sheet so the edit view matches it.
         CopyPixel(BitMapIconKomplett, IconPotX(IconNummerWahl), IconPotY(IconNummerWahl), BitMapIconShow, 0, 0, 32, 32, False)
-        ABMweg.Dispose() : ABMweg = Nothing
+        DummyDateiLoad.Dispose() : DummyDateiLoad = Nothing
         P.Refresh() : PP.Refresh()
     End Sub
 

@@ -106,13 +106,13 @@ Module mMapEditor
         Dim NN As Integer
         Dim Z As Integer
         Dim X, Y As Integer
-        Dim Botten As Rectangle
+        Dim ViewRect As Rectangle
         Dim GridPen As New Pen(Color.DarkGray)
 
-        Botten.X = OX
-        Botten.Y = OY
-        Botten.Width = 320
-        Botten.Height = 192
+        ViewRect.X = OX
+        ViewRect.Y = OY
+        ViewRect.Width = 320
+        ViewRect.Height = 192
 
         ' Y Pos
         Y = 0
@@ -124,7 +124,7 @@ Module mMapEditor
         Next Z
 
         ' For clicks to hit the drawn cell, OX and OY must equal MapOffX and MapOffY times 32.
-        G.DrawImage(BitMapMapKomplett, 0, 0, Botten, GraphicsUnit.Pixel)
+        G.DrawImage(BitMapMapKomplett, 0, 0, ViewRect, GraphicsUnit.Pixel)
 
         NN = 0 : Y = 0
         ' 11 vertical lines (x = 0 to 320) and 7 horizontal lines (y = 0 to 192) outline the 10×6
@@ -151,12 +151,12 @@ Module mMapEditor
 
     Sub LoadMapIcons(ByVal DateiName As String, ByVal P As Windows.Forms.PictureBox, ByVal PP As Windows.Forms.PictureBox)
         On Error Resume Next
-        Dim ABMbild As Image = Image.FromFile(DateiName)
-        Dim ABMweg As New Bitmap(ABMbild)
-        ABMbild.Dispose()
-        CopyPixel(ABMweg, 0, 0, BitMapMapKomplettIcon, 0, 0, 320, 128, False)
+        Dim DummyBild As Image = Image.FromFile(DateiName)
+        Dim DummyDateiLoad As New Bitmap(DummyBild)
+        DummyBild.Dispose()
+        CopyPixel(DummyDateiLoad, 0, 0, BitMapMapKomplettIcon, 0, 0, 320, 128, False)
         CopyPixel(BitMapMapKomplettIcon, MapIPotX(MapNummerWahl), MapIPotY(MapNummerWahl), BitMapMapShow, 0, 0, 32, 32, False)
-        ABMweg.Dispose() : ABMweg = Nothing
+        DummyDateiLoad.Dispose() : DummyDateiLoad = Nothing
         P.Refresh() : PP.Refresh()
     End Sub
 

@@ -20,12 +20,12 @@ Module mSkriptEditor
     ''' The reader opens modally and is disposed once it closes.
     ''' </summary>
     Public Sub MyOnSimpleReader()
-        Dim ThkeForm As BOKREADERFORM
-        ThkeForm = New BOKREADERFORM
+        Dim TheForm As BOKREADERFORM
+        TheForm = New BOKREADERFORM
         Beep()
-        ThkeForm.ShowDialog()
-        ThkeForm.Dispose()
-        ThkeForm = Nothing
+        TheForm.ShowDialog()
+        TheForm.Dispose()
+        TheForm = Nothing
     End Sub
 
     Public Sub MyOnFILELIST(ByVal FileName As String)

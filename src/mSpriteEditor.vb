@@ -360,7 +360,7 @@ Module mSpriteEditor
         TheDialog.ShowDialog()
         ' After the dialog, an empty FileName means it was cancelled.
         If TheDialog.FileName = "" Then Exit Sub
-        LoadSpritess(TheDialog.FileName, P, PP)
+        LoadSprites(TheDialog.FileName, P, PP)
         Beep()
     End Sub
 
@@ -369,7 +369,7 @@ Module mSpriteEditor
         TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
         Try
-            SaveSpritess(TheDialog.FileName)
+            SaveSprites(TheDialog.FileName)
             Beep()
         Catch ex As Exception
             MsgBox("Datei wurde NICHT gesichert !!!", MsgBoxStyle.Information, "Programm-Meldung")
@@ -380,7 +380,7 @@ Module mSpriteEditor
     ''' The top-left 320×192 area of the image becomes the sheet. Errors are skipped silently,
     ''' so a failed load gives no message.
     ''' </summary>
-    Public Sub LoadSpritess(ByVal DateiName As String, ByVal P As PictureBox, ByVal PP As PictureBox)
+    Public Sub LoadSprites(ByVal DateiName As String, ByVal P As PictureBox, ByVal PP As PictureBox)
 
         On Error Resume Next
 
@@ -396,21 +396,21 @@ Module mSpriteEditor
         PP.Refresh()
     End Sub
 
-    Public Sub SaveSpritess(ByVal DateiName As String)
+    Public Sub SaveSprites(ByVal DateiName As String)
 
-        Dim DummyDateiLoad As Bitmap
+        Dim DummyDateiSave As Bitmap
         Dim MyG As Graphics
-        DummyDateiLoad = New Bitmap(320, 192)
-        MyG = Graphics.FromImage(DummyDateiLoad)
+        DummyDateiSave = New Bitmap(320, 192)
+        MyG = Graphics.FromImage(DummyDateiSave)
         MyG.Clear(Color.Black)
-        CopyPixel(BitMapSpriteKomplett, 0, 0, DummyDateiLoad, 0, 0, 320, 192, False)
-        With DummyDateiLoad
+        CopyPixel(BitMapSpriteKomplett, 0, 0, DummyDateiSave, 0, 0, 320, 192, False)
+        With DummyDateiSave
             ' The file is always written as BMP, whatever extension was chosen.
             .Save(DateiName, System.Drawing.Imaging.ImageFormat.Bmp)
         End With
         MyG.Dispose()
-        DummyDateiLoad.Dispose()
-        DummyDateiLoad = Nothing
+        DummyDateiSave.Dispose()
+        DummyDateiSave = Nothing
     End Sub
 
 End Module
