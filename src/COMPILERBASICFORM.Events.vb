@@ -177,14 +177,14 @@ Partial Public Class COMPILERBASICFORM
         ' Free space is MaxLength minus the current text length in characters. For example,
         ' MaxLength 32767 with 1000 characters typed gives 31767. Str puts a leading space before
         ' a non-negative number, so the line reads " Free: 31767 Byte  ".
-        Dim mySkriptInfoInt As Integer = Val(Len(SKRIPTEINGABETEXT.Text()))
-        Dim mySkriptInfoStr As String = Str(Val(SKRIPTEINGABETEXT.MaxLength()) - mySkriptInfoInt)
+        Dim mySkriptInfoInt As Integer = Len(SKRIPTEINGABETEXT.Text())
+        Dim mySkriptInfoStr As String = Str(SKRIPTEINGABETEXT.MaxLength() - mySkriptInfoInt)
         SKRIPTLINETEXT.Text = " Free:" & mySkriptInfoStr & " Byte  "
         ' Both status lines append the same mSkriptEditor.TheSkriptText. A status set by the
         ' script buttons therefore also shows under the compiler box, and the reverse.
         SKRIPTLINETEXT.Text = SKRIPTLINETEXT.Text & mSkriptEditor.TheSkriptText
-        Dim myCompileInfoInt As Integer = Val(Len(MYQUELLCODETEXT.Text()))
-        Dim myCompileInfoStr As String = Str(Val(MYQUELLCODETEXT.MaxLength()) - myCompileInfoInt)
+        Dim myCompileInfoInt As Integer = Len(MYQUELLCODETEXT.Text())
+        Dim myCompileInfoStr As String = Str(MYQUELLCODETEXT.MaxLength() - myCompileInfoInt)
         COMPILELINETEXT.Text = " Free:" & myCompileInfoStr & " Byte  "
         COMPILELINETEXT.Text = COMPILELINETEXT.Text & mSkriptEditor.TheSkriptText
     End Sub

@@ -204,15 +204,14 @@ Public Class cGDI
     Public Function Random(ByVal TheRandom As Integer) As Integer
         ' Rnd lies in [0, 1), so the result runs from 1 to TheRandom; e.g. 6 gives 1 to 6, and 0
         ' always gives 1.
-        Dim Zufall As Integer = CInt(Int((TheRandom * Rnd()) + 1))
-        Random = Zufall
+        Random = CInt(Int((TheRandom * Rnd()) + 1))
     End Function
     Public Function MakeRGBColor(ByVal R As Byte, ByVal G As Byte, ByVal B As Byte) As Color
         ' Alpha is always 255, so the colour is opaque.
-        MakeRGBColor = Color.FromArgb(CInt(R), CInt(G), CInt(B))
+        MakeRGBColor = Color.FromArgb(R, G, B)
     End Function
     Public Function MakeARGBColor(ByVal A As Byte, ByVal R As Byte, ByVal G As Byte, ByVal B As Byte) As Color
-        MakeARGBColor = Color.FromArgb(CInt(A), CInt(R), CInt(G), CInt(B))
+        MakeARGBColor = Color.FromArgb(A, R, G, B)
     End Function
     Private Sub SetColorPalette()
         MyPalette(0) = Color.FromArgb(0, 0, 0)

@@ -330,7 +330,6 @@ Module mAmalEditor
         ViewRect.Width = 320
         ViewRect.Height = 192
 
-        Jk = 0
         ' Only cells 0 to 239 form the 20 by 12 grid, so the extra 241st buffer byte is loaded and
         ' saved but never drawn.
         For Jk = 0 To 239
@@ -403,7 +402,7 @@ Module mAmalEditor
 
             ' Rows are 20 cells wide, so with zero offsets a click at (70, 40) gives column 2, row
             ' 1 and cell 22.
-            GF = (NX * 1) + (NY * 20)
+            GF = NX + (NY * 20)
 
             PutAmal(AmalNummerWahl, GF)
 
@@ -414,7 +413,7 @@ Module mAmalEditor
             NX = AmalOffX + e.X \ 32
             NY = AmalOffY + e.Y \ 32
 
-            GF = (NX * 1) + (NY * 20)
+            GF = NX + (NY * 20)
 
             ' The right button clears the cell to 0, which painting treats as having no sprite.
             PutAmal(0, GF)
@@ -439,7 +438,7 @@ Module mAmalEditor
             NX = AmalOffX + e.X \ 32
             NY = AmalOffY + e.Y \ 32
 
-            GF = (NX * 1) + (NY * 20)
+            GF = NX + (NY * 20)
 
             PutAmal(AmalNummerWahl, GF)
 
@@ -450,7 +449,7 @@ Module mAmalEditor
             NX = AmalOffX + e.X \ 32
             NY = AmalOffY + e.Y \ 32
 
-            GF = (NX * 1) + (NY * 20)
+            GF = NX + (NY * 20)
 
             PutAmal(0, GF)
 

@@ -9,8 +9,6 @@ Imports System.Runtime.InteropServices.Marshal
 Module mCompilerEditor
 
     Public Sub MyLoadCompile(ByVal TheDialog As System.Windows.Forms.FileDialog, ByRef TheText As String)
-        Dim Rückmeldung As String
-
         TheDialog.FileName = ""
         TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub

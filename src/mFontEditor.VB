@@ -112,15 +112,12 @@ Module mFontEditor
         SolidN = Nothing
     End Sub
     Public Sub MyOnMausFONTCOLORPIC(ByVal e As System.Windows.Forms.MouseEventArgs, ByVal P As PictureBox, ByVal PO As PictureBox)
-        Dim Z As Integer
-
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If e.X <= 0 Then Exit Sub
             If e.X >= 16 * 10 Then Exit Sub
 
-            Z = e.X \ (P.Width \ 16)
+            FontFarbWahl = e.X \ (P.Width \ 16)
 
-            FontFarbWahl = Z
             P.Refresh()
             PO.BackColor = MYGDI.GetColorPalette(FontFarbWahl)
             PO.Refresh()
@@ -130,7 +127,7 @@ Module mFontEditor
     End Sub
     Public Sub MyOnPaintVIEWFONTPIC(ByVal G As Graphics)
         G.Clear(Color.Black)
-        G.DrawImage(BitMapFontShow, 0, 0, 1 * 16, 16)
+        G.DrawImage(BitMapFontShow, 0, 0, 16, 16)
     End Sub
     Public Sub MyOnPaintEDITFONTPIC(ByVal G As Graphics, ByVal P As PictureBox)
         G.Clear(Color.Black)
@@ -138,7 +135,6 @@ Module mFontEditor
         Dim FarbWerte As Color
         Dim SolidN As SolidBrush
         Dim PenN As New Pen(Color.DarkGray)
-        Dim L As Integer
         Dim L1 As Integer
         Dim L2 As Integer
         Dim X As Integer
@@ -148,7 +144,6 @@ Module mFontEditor
         Dim Z1 As Integer
         Dim Z2 As Integer
 
-        L = 0
         Z2 = 0
         Y = 0
         For L2 = 1 To 16
@@ -161,7 +156,6 @@ Module mFontEditor
                 SolidN.Dispose()
                 Z1 = Z1 + 10
                 X = X + 1
-                L = L + 1
             Next
             Z2 = Z2 + 10
             Y = Y + 1
@@ -192,12 +186,10 @@ Module mFontEditor
 
         Dim X As Integer
         Dim Y As Integer
-        Dim L As Integer
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
             X = e.X \ 10
             Y = e.Y \ 10
-            L = X + 16 * Y
 
             BitMapFontShow.SetPixel(X, Y, MYGDI.GetColorPalette(FontFarbWahl))
             CopyPixel(BitMapFontShow, 0, 0, BitMapFontKomplett, FontPotX(FontNummerWahl), FontPotY(FontNummerWahl), 16, 16, False)
@@ -207,7 +199,6 @@ Module mFontEditor
         If e.Button = Windows.Forms.MouseButtons.Right Then
             X = e.X \ 10
             Y = e.Y \ 10
-            L = X + 16 * Y
 
             BitMapFontShow.SetPixel(X, Y, MYGDI.GetColorPalette(0))
             CopyPixel(BitMapFontShow, 0, 0, BitMapFontKomplett, FontPotX(FontNummerWahl), FontPotY(FontNummerWahl), 16, 16, False)
@@ -223,12 +214,10 @@ Module mFontEditor
 
         Dim X As Integer
         Dim Y As Integer
-        Dim L As Integer
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
             X = e.X \ 10
             Y = e.Y \ 10
-            L = X + 16 * Y
 
             BitMapFontShow.SetPixel(X, Y, MYGDI.GetColorPalette(FontFarbWahl))
             CopyPixel(BitMapFontShow, 0, 0, BitMapFontKomplett, FontPotX(FontNummerWahl), FontPotY(FontNummerWahl), 16, 16, False)
@@ -238,7 +227,6 @@ Module mFontEditor
         If e.Button = Windows.Forms.MouseButtons.Right Then
             X = e.X \ 10
             Y = e.Y \ 10
-            L = X + 16 * Y
 
             BitMapFontShow.SetPixel(X, Y, MYGDI.GetColorPalette(0))
             CopyPixel(BitMapFontShow, 0, 0, BitMapFontKomplett, FontPotX(FontNummerWahl), FontPotY(FontNummerWahl), 16, 16, False)
@@ -277,7 +265,6 @@ Module mFontEditor
 
     End Sub
     Public Sub LoadFont(ByVal TheDialog As System.Windows.Forms.FileDialog, ByVal P As PictureBox, ByVal PP As PictureBox)
-        Dim Laden As Boolean
         TheDialog.FileName = ""
         TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
@@ -285,7 +272,6 @@ Module mFontEditor
         Beep()
     End Sub
     Public Sub SaveFont(ByVal TheDialog As System.Windows.Forms.FileDialog)
-        Dim Saven As Boolean
         TheDialog.FileName = ""
         TheDialog.ShowDialog()
         If TheDialog.FileName = "" Then Exit Sub
@@ -378,7 +364,6 @@ Module mFontEditor
     Public Sub FloodFont(ByVal P As PictureBox, ByVal PP As PictureBox)
         Dim Z As Integer
         Dim S As Integer
-        Dim L As Integer
         Dim X As Integer
         Dim Y As Integer
 
@@ -400,7 +385,6 @@ Module mFontEditor
     Public Sub ClearFont(ByVal P As PictureBox, ByVal PP As PictureBox)
         Dim Z As Integer
         Dim S As Integer
-        Dim L As Integer
         Dim X As Integer
         Dim Y As Integer
 

@@ -124,8 +124,7 @@ Module mIconEditor
             If e.X >= 160 Then Exit Sub
             ' A 160-wide box gives 10 pixels per swatch, so e.X = 57 picks colour 5. The guards
             ' keep the result within 0 to 15.
-            Dim d As Integer = e.X \ (P.Width \ 16)
-            IconFarbWahl = d
+            IconFarbWahl = e.X \ (P.Width \ 16)
             P.Refresh()
 
             PO.BackColor = MYGDI.GetColorPalette(IconFarbWahl)
@@ -153,13 +152,10 @@ Module mIconEditor
         Dim CountX, CountY As Integer
         Dim b, c As Integer
         Dim IconCount As Integer
-        Dim PixelCount As Integer
         Dim PosY As Integer
         Dim aBRUSH As SolidBrush
         Dim Pen1 As New Pen(Color.DarkGray)
         G.Clear(Color.Black)
-        ' Pixel-Zähler
-        PixelCount = 0
         ' y Position
         PosY = 0
         CountY = 0
@@ -178,7 +174,6 @@ Module mIconEditor
                 aBRUSH.Dispose() : aBRUSH = Nothing
                 CountX = CountX + 10
                 b = b + 1
-                PixelCount = PixelCount + 1
             Next IconCount
             PosY = PosY + 10
             CountY = CountY + 1
@@ -206,12 +201,10 @@ Module mIconEditor
         If e.Y <= 0 Then Exit Sub
         If e.X >= 320 Then Exit Sub
         If e.Y >= 320 Then Exit Sub
-        Dim X, Y, count As Integer
+        Dim X, Y As Integer
         If e.Button = MouseButtons.Left Then
             X = e.X \ 10
             Y = e.Y \ 10
-            count = (X * 1) + (Y * 32)
-
             BitMapIconShow.SetPixel(X, Y, MYGDI.GetColorPalette(IconFarbWahl))
             ' Writes the whole edited tile back to its sheet slot, because the sheet is what gets
             ' saved and copied.
@@ -221,8 +214,6 @@ Module mIconEditor
         If e.Button = MouseButtons.Right Then
             X = e.X \ 10
             Y = e.Y \ 10
-            count = (X * 1) + (Y * 32)
-
             ' The right button paints palette entry 0.
             BitMapIconShow.SetPixel(X, Y, MYGDI.GetColorPalette(0))
             CopyPixel(BitMapIconShow, 0, 0, BitMapIconKomplett, IconPotX(IconNummerWahl), IconPotY(IconNummerWahl), 32, 32, False)
@@ -239,12 +230,10 @@ Module mIconEditor
         If e.X >= 320 Then Exit Sub
         If e.Y >= 320 Then Exit Sub
 
-        Dim X, Y, count As Integer
+        Dim X, Y As Integer
         If e.Button = MouseButtons.Left Then
             X = e.X \ 10
             Y = e.Y \ 10
-            count = (X * 1) + (Y * 32)
-
             BitMapIconShow.SetPixel(X, Y, MYGDI.GetColorPalette(IconFarbWahl))
             CopyPixel(BitMapIconShow, 0, 0, BitMapIconKomplett, IconPotX(IconNummerWahl), IconPotY(IconNummerWahl), 32, 32, False)
             P.Refresh()
@@ -252,8 +241,6 @@ Module mIconEditor
         If e.Button = MouseButtons.Right Then
             X = e.X \ 10
             Y = e.Y \ 10
-            count = (X * 1) + (Y * 32)
-
             BitMapIconShow.SetPixel(X, Y, MYGDI.GetColorPalette(0))
             CopyPixel(BitMapIconShow, 0, 0, BitMapIconKomplett, IconPotX(IconNummerWahl), IconPotY(IconNummerWahl), 32, 32, False)
             P.Refresh()

@@ -116,7 +116,6 @@ Module mMapEditor
 
         ' Y Pos
         Y = 0
-        Y = 0
 
         For Z = 0 To 239
             ' Each cell value indexes MapIPotX and MapIPotY, so it must stay within 0 to 40.
@@ -178,7 +177,7 @@ Module mMapEditor
             ' count = 8 + 20 = 28.
             X = MapOffX + (e.X \ 32)
             Y = MapOffY + (e.Y \ 32)
-            count = (X * 1) + (Y * 20)
+            count = X + (Y * 20)
 
             PutMap(MapNummerWahl, count)
             P.Refresh()
@@ -186,7 +185,7 @@ Module mMapEditor
         If e.Button = Windows.Forms.MouseButtons.Right Then
             X = MapOffX + (e.X \ 32)
             Y = MapOffY + (e.Y \ 32)
-            count = (X * 1) + (Y * 20)
+            count = X + (Y * 20)
 
             ' The right button puts tile 0 into the cell.
             PutMap(0, count)
@@ -205,7 +204,7 @@ Module mMapEditor
         If e.Button = Windows.Forms.MouseButtons.Left Then
             X = MapOffX + (e.X \ 32)
             Y = MapOffY + (e.Y \ 32)
-            count = (X * 1) + (Y * 20)
+            count = X + (Y * 20)
 
             PutMap(MapNummerWahl, count)
             P.Refresh()
@@ -213,7 +212,7 @@ Module mMapEditor
         If e.Button = Windows.Forms.MouseButtons.Right Then
             X = MapOffX + (e.X \ 32)
             Y = MapOffY + (e.Y \ 32)
-            count = (X * 1) + (Y * 20)
+            count = X + (Y * 20)
 
             PutMap(0, count)
             P.Refresh()

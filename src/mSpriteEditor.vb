@@ -130,12 +130,10 @@ Module mSpriteEditor
     ''' gives colour 4.
     ''' </summary>
     Public Sub MyOnMausSPRITECOLORPIC(ByVal e As System.Windows.Forms.MouseEventArgs, ByVal P As PictureBox, ByVal PO As PictureBox)
-        Dim Pos As Integer
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If e.X <= 0 Then Exit Sub
             If e.X >= 160 Then Exit Sub
-            Pos = e.X \ (P.Width \ 16)
-            SpriteFarbWahl = CByte(Pos)
+            SpriteFarbWahl = e.X \ (P.Width \ 16)
             P.Refresh()
             PO.BackColor = MYGDI.GetColorPalette(SpriteFarbWahl)
             PO.Refresh()
@@ -153,13 +151,12 @@ Module mSpriteEditor
     ''' the 320×320 area.
     ''' </summary>
     Public Sub MyOnPaintEDITSPRITEPIC(ByVal G As Graphics, ByVal P As PictureBox)
-        Dim Feld, X, Y, XCont, YCont As Integer
+        Dim X, Y, XCont, YCont As Integer
         Dim TheColor As Color
         Dim TheBrush As SolidBrush
         Dim ThePen As New Pen(Color.DarkGray)
 
         G.Clear(Color.Black)
-        Feld = 0
         X = 0
         Y = 0
         For YCont = 1 To 32
@@ -170,7 +167,6 @@ Module mSpriteEditor
                 G.FillRectangle(TheBrush, X, Y, 10, 10)
                 TheBrush.Dispose()
                 X = X + 10
-                Feld = Feld + 1
             Next
             Y = Y + 10
         Next
@@ -195,7 +191,7 @@ Module mSpriteEditor
     ''' Left paints the chosen colour and right paints palette entry 0.
     ''' </summary>
     Public Sub MyOnMausDownEDITSPRITEPIC(ByVal e As System.Windows.Forms.MouseEventArgs, ByVal P As PictureBox)
-        Dim PosX, PosY, PosP As Integer
+        Dim PosX, PosY As Integer
 
         If e.X <= 0 Then Exit Sub
         If e.Y <= 0 Then Exit Sub
@@ -204,7 +200,6 @@ Module mSpriteEditor
         If e.Button = Windows.Forms.MouseButtons.Left Then
             PosX = e.X \ 10
             PosY = e.Y \ 10
-            PosP = PosX * 1 + PosY * 32
             BitMapSpriteShow.SetPixel(PosX, PosY, MYGDI.GetColorPalette(SpriteFarbWahl))
             ' The whole sprite is copied back into the sheet after every pixel, so the sheet,
             ' load, save and copy all see the edit at once.
@@ -215,7 +210,6 @@ Module mSpriteEditor
         If e.Button = Windows.Forms.MouseButtons.Right Then
             PosX = e.X \ 10
             PosY = e.Y \ 10
-            PosP = PosX * 1 + PosY * 32
             BitMapSpriteShow.SetPixel(PosX, PosY, MYGDI.GetColorPalette(0))
             CopyPixel(BitMapSpriteShow, 0, 0, BitMapSpriteKomplett, SpritePotX(SpriteNummerWahl), SpritePotY(SpriteNummerWahl), 32, 32, False)
             P.Refresh()
@@ -227,7 +221,7 @@ Module mSpriteEditor
     ''' strokes paint continuously.
     ''' </summary>
     Public Sub MyOnMausMoveEDITSPRITEPIC(ByVal e As System.Windows.Forms.MouseEventArgs, ByVal P As PictureBox)
-        Dim PosX, PosY, PosP As Integer
+        Dim PosX, PosY As Integer
 
         If e.X <= 0 Then Exit Sub
         If e.Y <= 0 Then Exit Sub
@@ -235,17 +229,15 @@ Module mSpriteEditor
         If e.Y >= 320 Then Exit Sub
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            PosX = (e.X) \ 10
-            PosY = (e.Y) \ 10
-            PosP = PosX * 1 + PosY * 32
+            PosX = e.X \ 10
+            PosY = e.Y \ 10
             BitMapSpriteShow.SetPixel(PosX, PosY, MYGDI.GetColorPalette(SpriteFarbWahl))
             CopyPixel(BitMapSpriteShow, 0, 0, BitMapSpriteKomplett, SpritePotX(SpriteNummerWahl), SpritePotY(SpriteNummerWahl), 32, 32, False)
             P.Refresh()
         End If
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            PosX = (e.X) \ 10
-            PosY = (e.Y) \ 10
-            PosP = PosX * 1 + PosY * 32
+            PosX = e.X \ 10
+            PosY = e.Y \ 10
             BitMapSpriteShow.SetPixel(PosX, PosY, MYGDI.GetColorPalette(0))
             CopyPixel(BitMapSpriteShow, 0, 0, BitMapSpriteKomplett, SpritePotX(SpriteNummerWahl), SpritePotY(SpriteNummerWahl), 32, 32, False)
             P.Refresh()
